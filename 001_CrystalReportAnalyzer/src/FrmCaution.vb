@@ -1,0 +1,6 @@
+Public Class FrmCaution
+    Private Sub btnOutChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOutChange.Click
+        ' Closes only this dialog; the app exits when the main form closes.
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,485 @@
+Imports System.IO
+
+
+Partial Public Class FrmCrAnalyzer
+	Inherits System.Windows.Forms.Form
+
+	''' <summary>列ヘッダークリック時</summary>
+	''' <param name="sender">sender</param>
+	''' <param name="e">列ヘッダークリック時e</param>
+	''' <remarks>並べ替え実施</remarks>
+	Private Sub Grd_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles Grd.ColumnClick
+
+		If m_blnEventEnabled = False Then Exit Sub
+
+		Cursor.Current = Cursors.WaitCursor
+
+		Dim dct As New System.Collections.Generic.SortedList(Of String, ListViewItem)
+		Dim i As Integer
+
+		' The sort is always ascending. Clicking the same header again does not reverse it.
+		For i = 0 To Grd.Items.Count - 1								' listviewの要素数
+			Dim key As String									' ソートキー
+
+            ' Only the listed columns are compared as text. Every other column must be blank or
+            ' hold text CDec can parse, or the sort throws.
+            Dim k As m_ColIdx = CType(e.Column, m_ColIdx)
+			Select Case k
+				Case m_ColIdx.Nm, m_ColIdx.Ppi, m_ColIdx.St, m_ColIdx.Ed, m_ColIdx.Sts, m_ColIdx.Cmt
+					'文字列型カラム
+					key = Grd.Items(i).SubItems(e.Column).Text
+				Case Else
+					'日付型・整数型カラム
+					If Grd.Items(i).SubItems(e.Column).Text.Trim = String.Empty Then
+						' Blank cells get ten spaces, so they sort ahead of every padded number.
+						key = Space(10)
+					Else
+						' Left-padding to width 10 makes the string order match the numeric order.
+						' For example, "9" becomes "         9" and sorts before "        10". A
+						' value longer than 10 characters is not padded and can sort out of place.
+						key = CDec(Grd.Items(i).SubItems(e.Column).Text).ToString.PadLeft(10)
+					End If
+
+			End Select
+
+			' The full path from column 1 is appended so that rows with equal sort values still
+			' get distinct keys and keep a stable order by path. SortedList.Add throws on a
+			' duplicate key, so two rows with the same path and the same value would fail here.
+			key = key & vbTab & Grd.Items(i).SubItems(1).Text
+			dct.Add(key, Grd.Items(i))
+		Next
+
+		Grd.BeginUpdate()
+		Grd.Items.Clear()
+
+		Dim j As Integer							' SortedListソート後の行ループカウンタ
+
+		For j = 0 To dct.Count - 1
+			Grd.Items.Add(dct.Values(j))
+		Next
+
+		GrdRenumber(0)
+
+		Grd.EndUpdate()
+
+		dct.Clear()
+		dct = Nothing
+
+		Cursor.Current = Cursors.Default
+    End Sub
+
+	''' <summary>
+	''' メニューコピー押下時
+	''' </summary>
+	''' <param name="sender">object</param>
+	''' <param name="e">KeyEventArgs</param>
+	''' <remarks>コピー処理</remarks>
+    Private Sub Grd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grd.KeyDown
+
+
+		If m_blnEventEnabled = False Then Exit Sub
+
+		' コピー対象判定（1：全選択,2：選択範囲のみ)
+		Dim intCopyRange As Integer = 0
+		' Ctrl+Alt+C must be tested before plain Ctrl+C, because the Ctrl+C test below also
+		' matches when Alt is held.
+		If sender Is tsmCopyAll OrElse (e.KeyCode = Keys.C AndAlso e.Control AndAlso e.Alt) Then
+			intCopyRange = 1
+		ElseIf sender Is tsmCopySelection OrElse (e.KeyCode = Keys.C AndAlso e.Control) Then
+			intCopyRange = 2
+		Else
+			Exit Sub
+		End If
+
+		Dim clpTxt As String = String.Empty			' コピー用テキスト
+		Dim intCol As Integer           ' コピー用列ループカウンタ
+		Dim intRow As Integer           ' コピー用行ループカウンタ
+
+		' ヘッダー
+		For intCol = 0 To Grd.Columns.Count - 1
+			If intCol > 0 Then clpTxt = clpTxt & vbTab
+			clpTxt = clpTxt & Grd.Columns(intCol).Text
+		Next
+
+		clpTxt = clpTxt & vbCrLf
+
+		' 行データ
+		For intRow = 0 To Grd.Items.Count - 1
+			' The header line is always copied, even when no rows are selected.
+			If intCopyRange = 1 OrElse Grd.SelectedIndices.Contains(intRow) Then	' 全選択 or 選択行
+				For intCol = 0 To Grd.Columns.Count - 1
+					If intCol > 0 Then clpTxt = clpTxt & vbTab
+					clpTxt = clpTxt & Grd.Items(intRow).SubItems(intCol).Text
+				Next
+				clpTxt = clpTxt & vbCrLf
+			End If
+		Next
+
+		Clipboard.SetText(clpTxt)
+
+	End Sub
+
+	''' <summary>
+	''' iniファイルの書込み
+	''' </summary>
+	''' <returns>結果(Boolean)</returns>
+	''' <remarks>無し</remarks>
+	Private Function IniFileWrite() As Boolean
+
+		Dim strFile As String = String.Empty
+
+		Try
+			strFile = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileNameWithoutExtension(Application.ExecutablePath) & ".ini")
+
+			Using sw As New StreamWriter(strFile, False)
+				sw.WriteLine(GetEncryptString(m_ChekString, System.Net.Dns.GetHostName))
+				' The line order here is the fixed layout IniFileRead expects: check code, server,
+				' database, user, password, width, height, folder.
+				sw.WriteLine(m_strSvrName)
+				sw.WriteLine(m_strDbName)
+				sw.WriteLine(m_strUsrName)
+				sw.WriteLine(m_strPassword)
+				Select Case Me.WindowState
+					Case FormWindowState.Maximized
+						' A width of "0" is the marker the reader treats as maximized.
+						sw.WriteLine("0")
+						sw.WriteLine("0")
+					Case FormWindowState.Normal
+						sw.WriteLine(Me.Width)
+						sw.WriteLine(Me.Height)
+					Case FormWindowState.Minimized
+						' A minimized window saves the default size, so the next start is not
+						' restored at the minimized size.
+						sw.WriteLine(Me.DefaultSize.Width)
+						sw.WriteLine(Me.DefaultSize.Height)
+				End Select
+
+				If m_ofd Is Nothing Then
+					sw.WriteLine(String.Empty)
+				Else
+					sw.WriteLine(m_ofd.InitialDirectory)
+				End If
+
+				sw.Close()
+			End Using
+
+			Return True
+
+		Catch ex As Exception
+            MsgBox("設定ファイルの書き込みに失敗しました。" + vbCrLf + strFile, MsgBoxStyle.OkOnly, "確認")
+            Return False
+        End Try
+
+	End Function
+
+	''' <summary>
+	''' iniファイルの読込み
+	''' </summary>
+	''' <returns>結果（Boolean)</returns>
+	''' <remarks>無し</remarks>
+	Private Function IniFileRead() As Boolean
+
+		Dim strFile As String = String.Empty
+
+		Try
+			strFile = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileNameWithoutExtension(Application.ExecutablePath) & ".ini")
+
+			If IO.File.Exists(strFile) Then
+
+				Dim strData As String() = IO.File.ReadAllLines(strFile)
+
+				' チェックコード不一致の時、初期処理をやめる
+				If GetDecryptString(strData(0), System.Net.Dns.GetHostName) <> m_ChekString Then Return False
+
+				m_strSvrName = strData(1)
+				m_strDbName = strData(2)
+				m_strUsrName = strData(3)
+				m_strPassword = strData(4)
+				If strData(5) = "0" Then
+					Me.WindowState = FormWindowState.Maximized
+				Else
+					' The text is converted implicitly. A non-numeric or missing line throws into
+					' the Catch, and the fields already assigned above stay assigned.
+					Me.Width = strData(5)
+					Me.Height = strData(6)
+				End If
+
+				' m_ofd must already exist when this runs. Otherwise the Catch returns False.
+				If strData(7) <> String.Empty Then m_ofd.InitialDirectory = strData(7)
+
+				btnCredit.Visible = False
+				tsmCredit.Visible = False
+
+			Else
+
+				' With no settings file, the caution dialog is shown and the method still returns
+				' True with the current values.
+				Using fm As New FrmCaution
+					fm.ShowDialog()
+					fm.Dispose()
+				End Using
+
+			End If
+
+            Return True
+
+        Catch ex As Exception
+			Return False
+		End Try
+
+	End Function
+
+	''' <summary>
+	''' オブジェクトの解析処理(再帰)
+	''' </summary>
+	''' <param name="Doc">対象Document</param>
+	''' <remarks>無し</remarks>
+    Private Sub AnalyzeObjects(ByRef Doc As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+
+		' Subreports recurse into this method and add to the same m_dcmColCnt, so a row's counts
+		' include all of its subreports.
+		If m_blnCancel = True Then Exit Sub
+
+		For Each ts As CrystalDecisions.CrystalReports.Engine.Section In Doc.ReportDefinition.Sections	' セクションループ
+			Try
+				If m_blnCancel = True Then Exit Sub
+
+				For Each objReportObject As CrystalDecisions.CrystalReports.Engine.ReportObject In ts.ReportObjects	' オブジェクトループ
+
+                    Try
+                        If m_blnCancel = True Then Exit Sub
+
+                        Select Case objReportObject.Kind
+                            Case CrystalDecisions.Shared.ReportObjectKind.LineObject                ' 線オブジェクト
+                                Dim li As CrystalDecisions.CrystalReports.Engine.LineObject = CType(objReportObject, CrystalDecisions.CrystalReports.Engine.LineObject)
+                                m_dcmColCnt(12) += 1
+                                ' Index 13 counts lines that end in a different section from the
+                                ' one they start in.
+                                If CType(li, CrystalDecisions.CrystalReports.Engine.DrawingObject).EndSectionName <> ts.Name Then m_dcmColCnt(13) += 1
+
+                                ' Left equal to Right means vertical (14), Top equal to Bottom
+                                ' means horizontal (15). Diagonal lines are only counted in 12.
+                                If CType(li, CrystalDecisions.CrystalReports.Engine.ReportObject).Left = CType(li, CrystalDecisions.CrystalReports.Engine.DrawingObject).Right Then
+                                    RefreshSts("縦線:" & CType(li, CrystalDecisions.CrystalReports.Engine.ReportObject).Name)
+                                    m_dcmColCnt(14) += 1
+                                ElseIf CType(li, CrystalDecisions.CrystalReports.Engine.ReportObject).Top = CType(li, CrystalDecisions.CrystalReports.Engine.DrawingObject).Bottom Then
+                                    RefreshSts("横線:" & CType(li, CrystalDecisions.CrystalReports.Engine.ReportObject).Name)
+                                    m_dcmColCnt(15) += 1
+                                End If
+                                li = Nothing
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.BoxObject                 ' BOXオブジェクト
+                                RefreshSts("ＢＯＸオブジェクト:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.BoxObject).Name)
+                                m_dcmColCnt(16) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.TextObject                ' テキストボックス
+                                RefreshSts("テキストボックス:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.TextObject).Name)
+                                m_dcmColCnt(17) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.FieldHeadingObject        ' フィールドヘッダオブジェクト
+                                RefreshSts("フィールドヘッダオブジェクト:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.FieldHeadingObject).Name)
+                                m_dcmColCnt(18) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.FieldObject               ' フィールドオブジェクト
+                                RefreshSts("フィールドオブジェクト:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.FieldObject).Name)
+                                m_dcmColCnt(19) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.SubreportObject ' サブレポート
+                                RefreshSts("サブレポート:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.SubreportObject).Name)
+                                m_dcmColCnt(20) += 1
+
+                                Dim SubRptDoc As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
+                                Dim appEx As ApplicationException = Nothing
+                                ' Up to four attempts are made. The last exception is rethrown
+                                ' into the per-object Catch, which asks the user whether to
+                                ' continue.
+                                For retry As Integer = 0 To 3
+                                    Try
+                                        SubRptDoc = Doc.Subreports.Item(CType(objReportObject, CrystalDecisions.CrystalReports.Engine.SubreportObject).SubreportName)
+                                        appEx = Nothing
+                                        Exit For
+                                    Catch ex As Exception
+                                        appEx = ex
+                                    End Try
+                                Next
+                                If appEx IsNot Nothing Then Throw appEx
+
+                                AnalyzeObjects(SubRptDoc)                ' サブレポート処理の再帰呼び出し
+                                SubRptDoc = Nothing
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.BlobFieldObject                  ' Blob
+                                RefreshSts("Blobオブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(21) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.ChartObject                  ' Chart
+                                RefreshSts("チャートオブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(22) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.CrossTabObject                  ' Cross Tab
+                                RefreshSts("クロスタブオブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(23) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.MapObject                  ' Map
+                                RefreshSts("地図オブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(24) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.OlapGridObject                  ' OLAP
+                                RefreshSts("分析キューブオブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(25) += 1
+
+                            Case CrystalDecisions.Shared.ReportObjectKind.PictureObject ' Picture
+                                RefreshSts("画像オブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(26) += 1
+
+                        End Select
+
+                        ' This counts every object reached, including kinds not listed above, but
+                        ' not one whose processing threw first.
+                        m_dcmColCnt(11) += 1                ' 処理オブジェクト数
+
+                    Catch ex As Exception
+                        ' Answering No sets the cancel flag. This level and each caller stop at
+                        ' their next flag check.
+                        If MsgBox(ex.Message & vbCrLf & "ドキュメント:" & Doc.Name & vbCrLf & "セクション:" & ts.Name & vbCrLf & "オブジェクト:" & objReportObject.Name & vbCrLf & "このまま処理を続行しますか？" & vbCrLf, vbYesNo, "確認") = MsgBoxResult.No Then m_blnCancel = True ' Cancelフラグ設定
+                    End Try
+                Next
+
+                RefreshSts("セクション:" & ts.Name)
+                ' The section is not counted when cancellation exits through the Exit Sub above.
+                m_dcmColCnt(4) += 1
+
+            Catch ex As Exception
+                If MsgBox(ex.Message & vbCrLf & "ドキュメント:" & Doc.Name & vbCrLf & "セクション:" & ts.Name & vbCrLf & "このまま処理を続行しますか？" & vbCrLf, vbYesNo, "確認") = MsgBoxResult.No Then m_blnCancel = True ' Cancelフラグ設定
+            End Try
+        Next
+
+		' Tables, fields and data definition counts are only added when the section loop finishes
+		' without cancelling.
+		m_dcmColCnt(2) += Doc.Database.Tables.Count
+		' DB関係の処理
+		For Each ta As CrystalDecisions.CrystalReports.Engine.Table In Doc.Database.Tables					' テーブルループ
+			RefreshSts("テーブル:" & ta.Name)
+			m_dcmColCnt(3) += ta.Fields.Count
+		Next
+		m_dcmColCnt(5) += Doc.DataDefinition.Groups.Count
+		m_dcmColCnt(6) += Doc.DataDefinition.SortFields.Count
+		m_dcmColCnt(7) += Doc.DataDefinition.FormulaFields.Count
+		m_dcmColCnt(8) += Doc.DataDefinition.ParameterFields.Count
+		m_dcmColCnt(9) += Doc.DataDefinition.RunningTotalFields.Count
+		m_dcmColCnt(10) += Doc.DataDefinition.SQLExpressionFields.Count
+
+	End Sub
+
+	''' <summary>
+	''' AnalyzeObjectsのRASet部を切り出し（行のデバッグ用)
+	''' </summary>
+	''' <param name="intRow">行インデックス(Integer)</param>
+	''' <remarks>無し</remarks>
+    Private Sub AnalyzeSub(ByVal intRow As Integer)
+
+		Try
+			m_blnCancel = False            ' Cancelフラグ解除↓
+			GrdSetText(intRow, 46, Now.ToString("HH:mm:ss"))
+			GrdSetText(intRow, 47, String.Empty)
+			GrdSetText(intRow, 48, "分析中")
+			GrdSetText(intRow, 49, String.Empty)
+
+			' The counters are cleared for each file because AnalyzeObjects only adds to them.
+			Array.Clear(m_dcmColCnt, 0, m_dcmColCnt.Length)		' 各種カウント初期化
+
+			Dim strCrystalFilePath As String = GrdGetText(intRow, 1)		' フルパス取得
+            Dim d As CrystalDecisions.CrystalReports.Engine.ReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument ' レポートドキュメントオブジェクト
+			Dim rpt As CRAXDDRT.Report = Nothing				'　レポート オブジェクト
+			Try
+				RefreshSts("ファイルを読み込み中です:" & strCrystalFilePath)
+				d.Load(strCrystalFilePath)						' レポートファイルロード
+				AnalyzeObjects(d)                               '　レポートを解析
+				rpt = m_CRApp.OpenReport(strCrystalFilePath, 1)      ' レポートオープン(UnloadするDocumentを引数で返す)
+				AnalyzeReport(rpt, rpt)
+				Invoke(New Action(Of Control)(Sub(con As Control) con.Controls.Add(Grd)), Me)	' For文を実行するうえで必要な操作
+				Dim int As Integer = 2
+				' Counter index i is written to grid column i. Columns 0 and 1 are skipped, and
+				' zero counts leave the cell blank.
+				While int <= m_dcmColCnt.Length - 1
+					If m_dcmColCnt(int) > 0 Then GrdSetText(intRow, int, m_dcmColCnt(int).ToString("#,##0"))
+					int += 1
+				End While
+
+				' プレビューラスト計算
+				If m_dcmColCnt(43) = 0 Then
+					GrdSetText(intRow, 45, CDec("100.00"))
+				Else
+					GrdSetText(intRow, 45, CDec(CDec(m_dcmColCnt(44) / m_dcmColCnt(43) * 100).ToString("##0.00")))
+				End If
+
+				' 用紙の種類
+				Dim strPSize As String = String.Empty
+				If d.PrintOptions.PaperSize = CrystalDecisions.Shared.PaperSize.DefaultPaperSize Then
+					strPSize = m_defPrt.PrinterSettings.DefaultPageSettings.PaperSize.ToString & "(既定)"
+				Else
+					strPSize = d.PrintOptions.PaperSize.ToString
+				End If
+				' This keeps the text after the last dot, upper-cased without "PAPER". For
+				' example, the enum name PaperA4 becomes "A4".
+				strPSize = strPSize.Split(CType(".", Char)).Last.ToUpper.Replace("PAPER", "")
+
+				' 用紙方向
+				Dim strPrintDirection As String = String.Empty
+				If d.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.DefaultPaperOrientation Then
+					If m_defPrt.PrinterSettings.DefaultPageSettings.Landscape = True Then
+						strPrintDirection = "横(既定)"
+					Else
+						strPrintDirection = "縦(既定)"
+					End If
+				ElseIf d.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Landscape Then
+					strPrintDirection = "横"
+				Else
+					strPrintDirection = "縦"
+				End If
+				GrdSetText(intRow, 31, strPSize & "/" & strPrintDirection)
+
+                ' 上下左右の余白
+                GrdSetText(intRow, 32, (d.PrintOptions.PageMargins.topMargin / 567).ToString("#,##0.00"))
+                GrdSetText(intRow, 33, (d.PrintOptions.PageMargins.bottomMargin / 567).ToString("#,##0.00"))
+                GrdSetText(intRow, 34, (d.PrintOptions.PageMargins.leftMargin / 567).ToString("#,##0.00"))
+                GrdSetText(intRow, 35, (d.PrintOptions.PageMargins.rightMargin / 567).ToString("#,##0.00"))
+
+				GrdSetText(intRow, 29, IO.File.GetCreationTime(strCrystalFilePath).ToString)              'FileSystemInfoのフィールドがおかしいため
+				GrdSetText(intRow, 30, IO.File.GetLastWriteTime(strCrystalFilePath).ToString)			  'FileSystemInfoのフィールドがおかしいため
+
+				' オブジェクトプロパティからリビジョン番号を取得するブロック
+				Dim SheetApp As New DSOFile.OleDocumentProperties() ' Document summary information object
+				SheetApp.Open(strCrystalFilePath, True, DSOFile.dsoFileOpenOptions.dsoOptionOpenReadOnlyIfNoWriteAccess)
+				GrdSetText(intRow, 27, CStr(SheetApp.SummaryProperties.RevisionNumber))
+				GrdSetText(intRow, 28, CStr(SheetApp.SummaryProperties.TotalEditTime))
+				SheetApp.Close(False) ' Close document
+				SheetApp = Nothing
+
+				' The end time and "完了" are written only when every step succeeded. On failure,
+				' column 48 stays "分析中" and column 49 gets the message.
+				GrdSetText(intRow, 47, Now.ToString("HH:mm:ss"))
+				GrdSetText(intRow, 48, "完了")
+				GrdSetText(intRow, 49, String.Empty)
+				RefreshSts("完了しました。" & Chr(34) & GrdGetText(intRow, 1) & Chr(34))
+
+			Catch ex As Exception
+				GrdSetText(intRow, 49, ex.Message)
+			End Try
+
+			' The release steps run whether or not loading and analysis succeeded.
+			m_CRApp.CanClose()
+			rpt = Nothing
+			d.Close()
+			d.Dispose()
+			d = Nothing
+
+			Invoke(New Action(Of Control)(Sub(con As Control) con.Controls.Add(Grd)), Me)	' For文を実行するうえで必要な操作
+
+		Catch ex As Exception
+			GrdSetText(intRow, 49, ex.Message)
+			' The event flag is set back on only when this outer Catch is reached.
+			m_blnEventEnabled = True            ' イベント実行制御フラグON
+		End Try
+
+	End Sub
+End Class

@@ -1,0 +1,12 @@
+using System;
+using System.Runtime.InteropServices;
+
+namespace CRAXDDRT {
+	[Guid("AF37680A-6120-4E28-96DD-63FD2DC27B7A")]
+	[TypeLibType(4304)]
+	[ComImport]
+	public interface IFieldElement {
+		[DispId(503)]
+		void SetLineSpacing([In] double LineSpacing, [In] CRLineSpacingType LineSpacingType);
+	}
+}

@@ -1,0 +1,50 @@
+using System;
+using System.Runtime.CompilerServices;
+using System.Runtime.InteropServices;
+using System.Security;
+
+namespace CRAXDDRT
+{
+    [ComImport]
+    [Guid("2B78E401-E7D0-49BF-8F16-CFD6324DB307")]
+    [TypeLibType(400)]
+    [InterfaceType(1)]
+    public interface IDArea
+    {
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        void showHideArea();
+    }
+
+    [ComImport]
+    [Guid("2B78E40B-E7D0-49BF-8F16-CFD6324DB307")]
+    [TypeLibType(400)]
+    [InterfaceType(1)]
+    public interface IDCrossTabObject
+    {
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        void getCursorHitInfo([In] int xOffset, [In] int yOffset, [MarshalAs(UnmanagedType.Interface)] out IReportObject ppReportObject, out CRGridObjectCursorHitType hit);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        bool canDoTopN();
+    }
+
+    [ComImport]
+    [InterfaceType(1)]
+    [Guid("2B78E407-E7D0-49BF-8F16-CFD6324DB307")]
+    [TypeLibType(400)]
+    public interface IDDatabaseFieldDefinition
+    {
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        void browseData([In, ComAliasName("stdole.OLE_HANDLE")] int hWnd);
+    }
+
+    [ComImport]
+    [TypeLibType(400)]
+    [Guid("B5D7967C-F798-453B-AE0B-9909F8C80F66")]
+    [InterfaceType(1)]
+    public interface IDDatabaseTable
+    {
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        int getParentTable();
+    }
+}
