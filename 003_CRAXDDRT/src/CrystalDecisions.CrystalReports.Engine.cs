@@ -118,6 +118,26 @@ namespace CRAXDDRT
     public class SectionClass : ISection, Section, ISectionEvent_Event, IDSection
     {
         /// <summary>
+        /// Name of the section
+        /// </summary>
+        public virtual extern string Name
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+        }
+
+        /// <summary>
+        /// Report objects of the section
+        /// </summary>
+        public virtual extern ReportObjects ReportObjects
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.Interface)]
+            get;
+        }
+
+        /// <summary>
         /// Adds Field Object to the section
         /// </summary>
         /// <param name="Field">Field</param>

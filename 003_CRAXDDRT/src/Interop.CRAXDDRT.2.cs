@@ -6,6 +6,7 @@ namespace CRAXDDRT
     [ComImport, ClassInterface(ClassInterfaceType.None), Guid("BF69EA46-4B4C-4729-A202-F1E9FF705816")]
     public class FormulaFieldDefinitionClass : IFormulaFieldDefinition, FormulaFieldDefinition, IDFormulaFieldDefinition, IFieldDefinition
     {
+        public virtual extern string Text { [return: MarshalAs(UnmanagedType.BStr)] [MethodImpl(MethodImplOptions.InternalCall)] get; }
         [DispId(0x160), MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void Check(out bool pBool, [MarshalAs(UnmanagedType.BStr)] out string ppErrorString);
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -71,6 +72,7 @@ namespace CRAXDDRT
     [ComImport, ClassInterface(ClassInterfaceType.None), Guid("CE7F6202-C1F7-43B6-9E57-294114F4995F")]
     public class GroupNameFieldDefinitionClass : IGroupNameFieldDefinition, GroupNameFieldDefinition, IFieldDefinition
     {
+        public virtual extern string GroupNameConditionFormula { [return: MarshalAs(UnmanagedType.BStr)] [MethodImpl(MethodImplOptions.InternalCall)] get; }
         extern CRFieldKind IFieldDefinition.Kind { [MethodImpl(MethodImplOptions.InternalCall)] get; }
         [ComAliasName("CRAXDDRT.CRFieldValueType")]
         extern CRFieldValueType IFieldDefinition.ValueType { [MethodImpl(MethodImplOptions.InternalCall)] [return: ComAliasName("CRAXDDRT.CRFieldValueType")] get; }

@@ -121,6 +121,12 @@ namespace CRAXDDRT {
     [System.Runtime.InteropServices.ComImport(), System.Runtime.InteropServices.GuidAttribute("27395A00-A1F8-4FBE-90F9-1C9C1FB8B876"), System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public class SQLExpressionFieldDefinitionClass : ISQLExpressionFieldDefinition, SQLExpressionFieldDefinition, IFieldDefinition, IDSQLExpressionFieldDefinition {
         
+        public virtual extern string Text {
+            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)]
+            get;
+        }
+        
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispId(384)]
         public virtual extern void Check(out bool pBool, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] out string ppErrorString);

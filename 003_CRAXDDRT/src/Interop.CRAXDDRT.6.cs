@@ -226,7 +226,7 @@ namespace CRAXDDRT
         extern global::CRAXDDRT.CrossTabObject global::CRAXDDRT.IDTextObject2.getTextObjectInCrossTabParent();
     }
 
-    public enum __MIDL___MIDL_itf_crvb60d_0002_0178_0001
+    public enum CRFieldValueType
     {
         crInt8sField = 1,
         crInt8uField = 2,

@@ -300,5 +300,46 @@ namespace CRAXDDRT
 		public virtual extern void pasteMultiObjectsFromClipboard([In][MarshalAs(UnmanagedType.Struct)] object sectionList, [In][MarshalAs(UnmanagedType.Struct)] object endSectionList, [In][MarshalAs(UnmanagedType.Struct)] object contentRectList, [In][MarshalAs(UnmanagedType.Struct)] object undroppableObjectIndexList, [In][MarshalAs(UnmanagedType.Struct)] object docPtX, [In][MarshalAs(UnmanagedType.Struct)] object docPtY);
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void getZoomModeOption(out int retVal);
+		public virtual extern Sections Sections
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Interface)]
+			get;
+		}
+		public virtual extern FormulaFieldDefinitions FormulaFields
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Interface)]
+			get;
+		}
+		public virtual extern GroupNameFieldDefinitions GroupNameFields
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Interface)]
+			get;
+		}
+		public virtual extern SQLExpressionFieldDefinitions SQLExpressionFields
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Interface)]
+			get;
+		}
+		public virtual extern string RecordSelectionFormula
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.BStr)]
+			get;
+		}
+		public virtual extern string GroupSelectionFormula
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.BStr)]
+			get;
+		}
+		public virtual extern int LastGetFormulaSyntax
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+		}
 	}
 }
