@@ -1,5 +1,8 @@
 Imports System.Reflection
 
+' The forms and the clipboard are shared by the whole process: the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>Reaches the forms' private members, and makes report files with the stand-in's maker.</summary>
 Friend Module Privates
 
@@ -22,6 +25,20 @@ Friend Module Privates
     Friend Sub SetPrivate(ByVal target As Object, ByVal name As String, ByVal value As Object)
         Dim f As FieldInfo = target.GetType().GetField(name, Flags)
         If f IsNot Nothing Then f.SetValue(target, value) Else target.GetType().GetProperty(name, Flags).SetValue(target, value)
+    End Sub
+
+    ''' <summary>Creates the window handles of the form and the named control, as showing it would: Invoke
+    ''' needs the form's, and the list's selection works only with its own.</summary>
+    Friend Sub CreateHandles(ByVal frm As Form, ByVal name As String)
+        Dim handle As IntPtr = frm.Handle
+        handle = DirectCast(GetPrivate(frm, name), Control).Handle
+    End Sub
+
+    ''' <summary>Moves a control into a shown plain form, so that its Visible tells its own setting.</summary>
+    Friend Sub ShowInHost(ByVal ctl As Control)
+        Dim host As New Form()
+        host.Controls.Add(ctl)
+        host.Show()
     End Sub
 
     ''' <summary>Writes the definition to a new folder and makes it a .rpt there with RptMaker.</summary>

@@ -494,7 +494,7 @@ Partial Public Class FrmCrAnalyzer
     ''' <param name="sender">送出オブジェクト</param>
     ''' <param name="e">イベント引数</param>
     ''' <remarks></remarks>
-    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelp.Click
+    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelp.Click, tsmHelp.Click
         Try
             'Helpフォルダ配下の実行ファイル名のHelpIndexファイル名を作成
             Dim strHlpFileName As String =

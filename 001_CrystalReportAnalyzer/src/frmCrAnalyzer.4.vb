@@ -468,7 +468,7 @@ Partial Public Class FrmCrAnalyzer
 #Region "コピー関連"
 
     Private Sub tsmCopy_Click(sender As Object, e As EventArgs) Handles tsmCopySelection.Click, tsmCopyAll.Click
-        Grd_KeyDown(sender, Nothing)
+        Grd_KeyDown(sender, New KeyEventArgs(Keys.None))
     End Sub
 
 #End Region

@@ -152,9 +152,11 @@ Partial Public Class FrmCrResizer
         If Not Me.m_fbd Is Nothing Then Me.m_fbd.Dispose()
         If Not Me.m_ofd Is Nothing Then Me.m_ofd.Dispose()
 
-        If Not Me.m_FrmCrViewer Is Nothing Then
+        If Not Me.m_FrmCrConnect Is Nothing Then
             Me.m_FrmCrConnect.Close()
             Me.m_FrmCrConnect.Dispose()
+        End If
+        If Not Me.m_FrmCrViewer Is Nothing Then
             Me.m_FrmCrViewer.Close()
             Me.m_FrmCrViewer.Dispose()
         End If
@@ -256,8 +258,6 @@ Partial Public Class FrmCrResizer
                                                                          btnFileDown.Click, _
                                                                          tsmFileUp.Click, _
                                                                          tsmFileDown.Click
-
-        Me.pnlWait.Visible = True
 
         '処理中の場合は後続処理を中止
         If Not Me.m_blnEventEnabled Then Exit Sub

@@ -215,9 +215,10 @@ Partial Public Class FrmCrResizer
             ReSizeRow(intRow)
         Next
 
-        '表示更新
+        '表示更新・終了時UI処理
         Me.Invoke(New Action(Of Control)(Sub(c As Control)
                                              c.Refresh()
+                                             Me.ReSize_End()
                                          End Sub), Me)
     End Sub
 
@@ -453,7 +454,7 @@ Partial Public Class FrmCrResizer
 #End Region
 
 #Region "ヘルプ"
-    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelp.Click
+    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelp.Click, tsmHelp.Click
         Dim strHelpPath As String
         Try
             ' Example: with the program at C:\Tools\Resizer.exe this gives

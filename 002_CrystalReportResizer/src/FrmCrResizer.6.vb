@@ -547,8 +547,8 @@ Partial Public Class FrmCrResizer
 #End Region
 
     Private Sub tsmCopy_Click(sender As Object, e As EventArgs) Handles tsmCopySelection.Click, tsmCopyAll.Click
-        ' Both menu items share this handler and pass no key event data.
-        Grd_KeyDown(sender, Nothing)
+        ' Both menu items share this handler and pass key event data with no key.
+        Grd_KeyDown(sender, New KeyEventArgs(Keys.None))
     End Sub
 
 End Class
