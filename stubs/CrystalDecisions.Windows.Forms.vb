@@ -52,7 +52,7 @@ Namespace CrystalDecisions.Windows.Forms
                 sb.AppendLine(indent & "セクション: " & sec.Name & "  高さ " & sec.Height)
                 For Each obj As ReportObject In sec.ReportObjects
                     Dim line As String = String.Format("{0}  {1} {2}  位置 {3},{4}  サイズ {5}x{6}", indent, obj.Kind, obj.Name, obj.Left, obj.Top, obj.Width, obj.Height)
-                    If TypeOf obj Is FontObject Then line &= "  " & DirectCast(obj, FontObject).Font.SizeInPoints & "pt"
+                    If TypeOf obj Is FontObject Then line &= "  " & DirectCast(obj, FontObject).Font.SizeInPoints.ToString("0.##") & "pt"
                     sb.AppendLine(line)
                 Next
             Next

@@ -3,9 +3,12 @@ Imports CrystalReportAnalyzer
 
 Public Class AnalyzerTests
 
-    ''' <summary>A report in the Crystal syntax, for the formula analysis' reference report.</summary>
-    Private Class CrystalSyntaxReport
+    ''' <summary>A report in the given formula syntax, for the formula analysis' reference report.</summary>
+    Private Class SyntaxReport
         Implements CRAXDDRT.Report
+        Public Sub New(ByVal syntax As Integer)
+            LastGetFormulaSyntax = syntax
+        End Sub
         Public ReadOnly Property Sections As CRAXDDRT.Sections Implements CRAXDDRT.Report.Sections
         Public ReadOnly Property FormulaFields As CRAXDDRT.FormulaFieldDefinitions Implements CRAXDDRT.Report.FormulaFields
         Public ReadOnly Property GroupNameFields As CRAXDDRT.GroupNameFieldDefinitions Implements CRAXDDRT.Report.GroupNameFields
@@ -34,13 +37,16 @@ Public Class AnalyzerTests
         Return Rows(frm)(0)
     End Function
 
-    <Fact>
-    Public Sub FormulaAnalysisCountsLinesCodeCommentWordsAndBranches()
+    ''' <summary>// starts a comment in the Crystal syntax (0) only.</summary>
+    <Theory>
+    <InlineData(0, "2,2,0,9,1,2,35,28,7")>
+    <InlineData(1, "2,0,2,12,1,2,35,35,0")>
+    Public Sub FormulaAnalysisCountsLinesCodeCommentWordsAndBranches(ByVal syntax As Integer, ByVal expected As String)
         Dim frm As FrmCrAnalyzer = NewAnalyzer()
-        CallPrivate(frm, "Analyze_Fomura_Sub", New CrystalSyntaxReport(), "x = ""a b"" // note" & vbCrLf & vbTab & "If y Then 1 Else 0", False)
+        CallPrivate(frm, "Analyze_Fomura_Sub", New SyntaxReport(syntax), "x = ""a b"" // note" & vbCrLf & vbTab & "If y Then 1 Else 0", False)
         Dim cnt As Decimal() = GetPrivate(frm, "m_dcmColCnt")
         ' statements, Crystal, Basic, words, branches, lines, characters, code, comment
-        Assert.Equal(New Decimal() {2, 2, 0, 9, 1, 2, 35, 28, 7}, cnt.Skip(36).Take(9).ToArray())
+        Assert.Equal(expected, String.Join(",", cnt.Skip(36).Take(9)))
     End Sub
 
     <Fact>
