@@ -56,6 +56,14 @@ Public Class ResizerTests
         Return GetPrivate(frm, "Grd")
     End Function
 
+    Private Shared Function TwoRowsSecondSelected(ByVal frm As FrmCrResizer) As ListView
+        Dim grd As ListView = Rows(frm)
+        grd.Items.Add(New ListViewItem({"1", "/r/a.rpt", "", "", "", "", "", ""}))
+        grd.Items.Add(New ListViewItem({"2", "/r/b.rpt", "", "", "", "", "", ""}))
+        grd.SelectedIndices.Add(1)
+        Return grd
+    End Function
+
     <Fact>
     Public Sub HalfScalesObjectsLinesBoxesSectionsAndTheSubreportAndShrinksFonts()
         Dim doc As ReportDocument = Resized(NewResizer(0.5))
@@ -175,10 +183,7 @@ Public Class ResizerTests
     <Fact>
     Public Sub CopySelectionPutsTheHeaderAndTheSelectedRowOnTheClipboard()
         Dim frm As FrmCrResizer = NewResizer(1)
-        Dim grd As ListView = Rows(frm)
-        grd.Items.Add(New ListViewItem({"1", "/r/a.rpt", "", "", "", "", "", ""}))
-        grd.Items.Add(New ListViewItem({"2", "/r/b.rpt", "", "", "", "", "", ""}))
-        grd.SelectedIndices.Add(1)
+        Dim grd As ListView = TwoRowsSecondSelected(frm)
         DirectCast(GetPrivate(frm, "tsmCopySelection"), ToolStripMenuItem).PerformClick()
         Dim lines As String() = Clipboard.GetText().Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(2, lines.Length)
@@ -188,10 +193,7 @@ Public Class ResizerTests
     <Fact>
     Public Sub RowMoveLeavesTheRunningIndicatorHidden()
         Dim frm As FrmCrResizer = NewResizer(1)
-        Dim grd As ListView = Rows(frm)
-        grd.Items.Add(New ListViewItem({"1", "/r/a.rpt", "", "", "", "", "", ""}))
-        grd.Items.Add(New ListViewItem({"2", "/r/b.rpt", "", "", "", "", "", ""}))
-        grd.SelectedIndices.Add(1)
+        Dim grd As ListView = TwoRowsSecondSelected(frm)
         Dim wait As Control = GetPrivate(frm, "pnlWait")
         ShowInHost(wait)
         CallPrivate(frm, "btnFileUpDown_Click", GetPrivate(frm, "btnFileUp"), EventArgs.Empty)
