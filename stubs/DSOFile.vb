@@ -14,10 +14,9 @@ Namespace DSOFile
 
         Public Sub Open(ByVal sfilename As String, ByVal openReadOnly As Boolean, ByVal options As dsoFileOpenOptions)
             Using root As RootStorage = RootStorage.OpenRead(sfilename)
-                Using s As CfbStream = root.OpenStream(ChrW(5) & "SummaryInformation")
-                    Dim data(CInt(s.Length) - 1) As Byte
-                    s.Read(data, 0, data.Length)
-                    m_Summary = New SummaryProperties(data)
+                Using s As CfbStream = root.OpenStream(ChrW(5) & "SummaryInformation"), ms As New MemoryStream
+                    s.CopyTo(ms)
+                    m_Summary = New SummaryProperties(ms.ToArray())
                 End Using
             End Using
         End Sub
