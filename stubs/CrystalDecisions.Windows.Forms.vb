@@ -1,6 +1,6 @@
 ' Stand-in for the report viewer control (CrystalDecisions.Windows.Forms.CrystalReportViewer), a
 ' renderer that can't be had here. It renders nothing: its first tab shows a plain read-only
-' listing of the report source (sections, objects, and the server and database logged on to).
+' listing of the report source (sections, objects, paper, and the server and database logged on to).
 ' Controls(0).Controls(0) is that TabControl, and drag and drop on the listing reach the viewer.
 Imports CrystalDecisions.CrystalReports.Engine
 
@@ -48,6 +48,7 @@ Namespace CrystalDecisions.Windows.Forms
             Dim sb As New Text.StringBuilder
             sb.AppendLine(indent & "レポート: " & doc.Name)
             If indent = String.Empty Then sb.AppendLine("サーバー: " & doc.LogonServer & "  データベース: " & doc.LogonDatabase)
+            sb.AppendLine(indent & "用紙: " & doc.PrintOptions.PaperSize.ToString() & " / " & doc.PrintOptions.PaperOrientation.ToString())
             For Each sec As Section In doc.ReportDefinition.Sections
                 sb.AppendLine(indent & "セクション: " & sec.Name & "  高さ " & sec.Height)
                 For Each obj As ReportObject In sec.ReportObjects

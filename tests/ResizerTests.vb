@@ -181,6 +181,19 @@ Public Class ResizerTests
     End Sub
 
     <Fact>
+    Public Sub UnlicensedRowAppliesThePrintersDefaultPaper()
+        Dim frm As FrmCrResizer = NewResizer(1)
+        ShowInHost(GetPrivate(frm, "btnCredit"))
+        SetPrivate(frm, "m_intPaperSize", CInt(PaperSize.DefaultPaperSize))
+        SetPrivate(frm, "m_intPaperOrient", -1)
+        CallPrivate(frm, "GrdAddFiles", New Object() {New String() {MakeReport(Definition, "resize")}})
+        CallPrivate(frm, "ReSizeRow", 0)
+        Dim converted As ReportDocument = GetPrivate(frm, "m_RptDocSumple")
+        Assert.Equal(PaperSize.DefaultPaperSize, converted.PrintOptions.PaperSize)
+        Assert.Equal(PaperOrientation.Landscape, converted.PrintOptions.PaperOrientation)
+    End Sub
+
+    <Fact>
     Public Sub CopySelectionPutsTheHeaderAndTheSelectedRowOnTheClipboard()
         Dim frm As FrmCrResizer = NewResizer(1)
         Dim grd As ListView = TwoRowsSecondSelected(frm)

@@ -322,10 +322,6 @@ Partial Public Class FrmCrAnalyzer
     Private Sub btnAnalyze_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnalyze.Click, tsmAnalyze.Click
         If m_blnEventEnabled = False Then Exit Sub
         Try
-            ' The flag stays False for the whole analysis. Analyze_End sets it back once the
-            ' worker has finished, so the guarded handlers ignore clicks while analysis runs.
-            m_blnEventEnabled = False
-
             If Grd.Items.Count = 0 Then
                 Grd.Select()
                 MessageBox.Show("分析するファイルを指定して下さい。", "指定エラー", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -336,6 +332,11 @@ Partial Public Class FrmCrAnalyzer
             If MessageBox.Show("分析を実行してよろしいですか？", "実行確認", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
             End If
+
+            ' The flag stays False for the whole analysis. Analyze_End sets it back once the
+            ' worker has finished, so the early exits above leave it enabled and the guarded
+            ' handlers ignore clicks while analysis runs.
+            m_blnEventEnabled = False
 
             'ウェイト表示開始
             pnlWait.Visible = True

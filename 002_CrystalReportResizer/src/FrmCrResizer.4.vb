@@ -58,7 +58,7 @@ Partial Public Class FrmCrResizer
             Exit Try
 
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         Finally
             m_blnEventEnabled = True
         End Try
@@ -158,7 +158,8 @@ Partial Public Class FrmCrResizer
             'その他の設定
             m_dblZoomW = CDbl(NumHorizontal.Value / 100)
             m_dblZoomH = CDbl(numVertical.Value / 100)
-            ' Only a value above zero changes the paper size in ReSizeRow.
+            ' -1 (変更なし) keeps each report's paper size; any other value, the printer's default 0
+            ' among them, is applied in ReSizeRow.
             m_intPaperSize = CInt(cmbPaperSize.SelectedValue)
             ' Index 0 keeps each report's orientation, which is stored as -1. Indexes 1 and 2 are
             ' cast to PaperOrientation when saving.
@@ -191,7 +192,7 @@ Partial Public Class FrmCrResizer
 
             ReSizeThread.Start()
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -296,7 +297,7 @@ Partial Public Class FrmCrResizer
                 If m_blnCancel = True Then Exit Try
 
                 '用紙サイズ変更
-                If m_intPaperSize > 0 Then
+                If m_intPaperSize >= 0 Then
                     Try
                         Dim Orient As PaperOrientation
                         ' A report on the printer's default paper has no orientation of its own,
@@ -437,7 +438,7 @@ Partial Public Class FrmCrResizer
             End If
 
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         Finally
             m_blnEventEnabled = True
         End Try
@@ -503,7 +504,7 @@ Partial Public Class FrmCrResizer
                 End If
             End Using
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         Finally
             m_blnEventEnabled = True
         End Try
@@ -514,8 +515,6 @@ Partial Public Class FrmCrResizer
 
         Try
             m_blnEventEnabled = False
-            If m_blnEventEnabled = False Then Exit Sub
-            m_blnEventEnabled = False
 
             If Directory.Exists(txtOutPath.Text) = True Then
                 Process.Start(txtOutPath.Text)
@@ -523,7 +522,7 @@ Partial Public Class FrmCrResizer
                 MsgBox("指定されたフォルダを確認出来ません。", MsgBoxStyle.OkOnly, "確認")
             End If
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         Finally
             m_blnEventEnabled = True
         End Try
@@ -555,7 +554,7 @@ Partial Public Class FrmCrResizer
                            IIf(m_fd.Font.Underline, ",下線", "").ToString()
             m_fntNew = m_fd.Font
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         Finally
             m_blnEventEnabled = True
         End Try
@@ -610,6 +609,8 @@ Partial Public Class FrmCrResizer
             btnFont.Text = "変更なし"
             m_fntNew = Nothing
         Else
+            ' btnFont_Click is guarded by the same flag, so it is set back before the call.
+            m_blnEventEnabled = True
             btnFont_Click(Nothing, Nothing)
         End If
         m_blnEventEnabled = True
