@@ -64,6 +64,16 @@ Public Class ResizerTests
         Return grd
     End Function
 
+    ''' <summary>Resizes the one row of the report unlicensed, on the given paper, and returns the converted clone.</summary>
+    Private Shared Function ConvertedUnlicensed(ByVal frm As FrmCrResizer, ByVal paper As PaperSize, ByVal rpt As String) As ReportDocument
+        ShowInHost(GetPrivate(frm, "btnCredit"))
+        SetPrivate(frm, "m_intPaperSize", CInt(paper))
+        SetPrivate(frm, "m_intPaperOrient", -1)
+        CallPrivate(frm, "GrdAddFiles", New Object() {New String() {rpt}})
+        CallPrivate(frm, "ReSizeRow", 0)
+        Return GetPrivate(frm, "m_RptDocSumple")
+    End Function
+
     <Fact>
     Public Sub HalfScalesObjectsLinesBoxesSectionsAndTheSubreportAndShrinksFonts()
         Dim doc As ReportDocument = Resized(NewResizer(0.5))
@@ -160,16 +170,11 @@ Public Class ResizerTests
     <Fact>
     Public Sub UnlicensedRowWritesNoFileAndThePreviewListsTheConvertedFirstReport()
         Dim frm As FrmCrResizer = NewResizer(0.5)
-        ShowInHost(GetPrivate(frm, "btnCredit"))
-        SetPrivate(frm, "m_intPaperSize", CInt(PaperSize.PaperA3))
-        SetPrivate(frm, "m_intPaperOrient", -1)
         DirectCast(GetPrivate(frm, "txtPrefixLeft"), TextBox).Text = "new_"
         Dim rpt As String = MakeReport(Definition, "resize")
-        CallPrivate(frm, "GrdAddFiles", New Object() {New String() {rpt}})
-        CallPrivate(frm, "ReSizeRow", 0)
+        Dim converted As ReportDocument = ConvertedUnlicensed(frm, PaperSize.PaperA3, rpt)
         Assert.Equal("完了", Rows(frm).Items(0).SubItems(6).Text)
         Assert.False(File.Exists(Path.Combine(Path.GetDirectoryName(rpt), "new_resize.rpt")))
-        Dim converted As ReportDocument = GetPrivate(frm, "m_RptDocSumple")
         Assert.Equal(PaperSize.PaperA3, converted.PrintOptions.PaperSize)
         Assert.Equal(PaperOrientation.Landscape, converted.PrintOptions.PaperOrientation)
         Dim viewer As New FrmCrViewerRiz()
@@ -182,13 +187,7 @@ Public Class ResizerTests
 
     <Fact>
     Public Sub UnlicensedRowAppliesThePrintersDefaultPaper()
-        Dim frm As FrmCrResizer = NewResizer(1)
-        ShowInHost(GetPrivate(frm, "btnCredit"))
-        SetPrivate(frm, "m_intPaperSize", CInt(PaperSize.DefaultPaperSize))
-        SetPrivate(frm, "m_intPaperOrient", -1)
-        CallPrivate(frm, "GrdAddFiles", New Object() {New String() {MakeReport(Definition, "resize")}})
-        CallPrivate(frm, "ReSizeRow", 0)
-        Dim converted As ReportDocument = GetPrivate(frm, "m_RptDocSumple")
+        Dim converted As ReportDocument = ConvertedUnlicensed(NewResizer(1), PaperSize.DefaultPaperSize, MakeReport(Definition, "resize"))
         Assert.Equal(PaperSize.DefaultPaperSize, converted.PrintOptions.PaperSize)
         Assert.Equal(PaperOrientation.Landscape, converted.PrintOptions.PaperOrientation)
     End Sub
