@@ -37,13 +37,18 @@ Public Class AnalyzerTests
         Return Rows(frm)(0)
     End Function
 
-    ''' <summary>// starts a comment in the Crystal syntax (0) only.</summary>
+    Private Const Formula As String = "x = ""a b"" // note" & vbCrLf & vbTab & "If y Then 1 Else 0"
+
+    ''' <summary>// starts a comment in the Crystal syntax (0) only, and -- in SQL; there a single quote
+    ''' opens a string, and a line may begin with one.</summary>
     <Theory>
-    <InlineData(0, "2,2,0,9,1,2,35,28,7")>
-    <InlineData(1, "2,0,2,12,1,2,35,35,0")>
-    Public Sub FormulaAnalysisCountsLinesCodeCommentWordsAndBranches(ByVal syntax As Integer, ByVal expected As String)
+    <InlineData(0, False, Formula, "2,2,0,9,1,2,35,28,7")>
+    <InlineData(1, False, Formula, "2,0,2,12,1,2,35,35,0")>
+    <InlineData(0, False, """a b"" & 'c // d' // it's", "1,1,0,3,0,1,24,17,7")>
+    <InlineData(1, True, "x = 'a b' -- it's", "0,0,0,3,0,1,17,10,7")>
+    Public Sub FormulaAnalysisCountsLinesCodeCommentWordsAndBranches(ByVal syntax As Integer, ByVal sql As Boolean, ByVal text As String, ByVal expected As String)
         Dim frm As FrmCrAnalyzer = NewAnalyzer()
-        CallPrivate(frm, "Analyze_Fomura_Sub", New SyntaxReport(syntax), "x = ""a b"" // note" & vbCrLf & vbTab & "If y Then 1 Else 0", False)
+        CallPrivate(frm, "Analyze_Fomura_Sub", New SyntaxReport(syntax), text, sql)
         Dim cnt As Decimal() = GetPrivate(frm, "m_dcmColCnt")
         ' statements, Crystal, Basic, words, branches, lines, characters, code, comment
         Assert.Equal(expected, String.Join(",", cnt.Skip(36).Take(9)))
@@ -115,6 +120,20 @@ Public Class AnalyzerTests
         Assert.Contains("TextObject Title  位置 200,100  サイズ 4000x400  14pt", page.Controls(0).Text)
         viewer.Preview(rpt, "srv2", "db2", "user", "")
         Assert.Contains("サーバー:   データベース: " & Environment.NewLine, page.Controls(0).Text)
+        viewer.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PreviewShowsTheSelectedRowWhereverTheFocusRests()
+        Dim frm As FrmCrAnalyzer = NewAnalyzer()
+        Dim grd As ListView = GetPrivate(frm, "Grd")
+        Dim rpt As String = SampleReport("small")
+        CallPrivate(frm, "GrdAddFiles", New Object() {New String() {rpt, SampleReport("rich")}})
+        grd.FocusedItem = grd.Items(1)
+        grd.SelectedIndices.Clear()
+        grd.SelectedIndices.Add(0)
+        Dim viewer As Form = PressPreview(frm, New FrmCrConnect())
+        Assert.Equal(rpt, DirectCast(GetPrivate(viewer, "crv"), Control).Controls(0).Controls(0).Controls(0).Text)
         viewer.Dispose()
     End Sub
 

@@ -41,6 +41,14 @@ Friend Module Privates
         host.Show()
     End Sub
 
+    ''' <summary>Presses プレビュー with the connection dialog set to be skipped, and returns the viewer.</summary>
+    Friend Function PressPreview(ByVal frm As Form, ByVal connect As Form) As Form
+        DirectCast(GetPrivate(connect, "chk1"), CheckBox).Checked = True
+        SetPrivate(frm, "m_FrmCrConnect", connect)
+        CallPrivate(frm, "btnPreview_Click", frm, EventArgs.Empty)
+        Return GetPrivate(frm, "m_FrmCrViewer")
+    End Function
+
     ''' <summary>Writes the definition to a new folder and makes it a .rpt there with RptMaker.</summary>
     Friend Function MakeReport(ByVal definition As String, ByVal name As String) As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))

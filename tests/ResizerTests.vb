@@ -193,6 +193,24 @@ Public Class ResizerTests
     End Sub
 
     <Fact>
+    Public Sub PreviewShowsTheConvertedFileOnlyWhenTheSelectedRowIsDone()
+        Dim frm As FrmCrResizer = NewResizer(1)
+        Dim rpt As String = MakeReport(Definition, "resize")
+        DirectCast(GetPrivate(frm, "txtPrefixLeft"), TextBox).Text = "new_"
+        File.Copy(rpt, Path.Combine(Path.GetDirectoryName(rpt), "new_resize.rpt"))
+        Dim grd As ListView = Rows(frm)
+        grd.Items.Add(New ListViewItem({"1", rpt, "", "", "", "", "", ""}))
+        grd.Items.Add(New ListViewItem({"2", rpt, "", "", "", "", "完了", ""}))
+        ' The focus rests on the done row while the batch's selection is on the other.
+        grd.FocusedItem = grd.Items(1)
+        grd.SelectedIndices.Add(0)
+        Dim viewer As Form = PressPreview(frm, New FrmCrConnect())
+        Assert.NotNull(DirectCast(GetPrivate(viewer, "crvOld"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource)
+        Assert.Null(DirectCast(GetPrivate(viewer, "crvNew"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource)
+        viewer.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub CopySelectionPutsTheHeaderAndTheSelectedRowOnTheClipboard()
         Dim frm As FrmCrResizer = NewResizer(1)
         Dim grd As ListView = TwoRowsSecondSelected(frm)

@@ -121,6 +121,7 @@ Partial Public Class FrmCrAnalyzer
             m_FrmCrViewer.Dispose()
         End If
         m_timerDelegate = Nothing
+        If m_timer IsNot Nothing Then m_timer.Dispose()
         m_timer = Nothing
         m_ofd = Nothing
         m_FrmCrViewer = Nothing
@@ -294,14 +295,14 @@ Partial Public Class FrmCrAnalyzer
 
             'プレビュー表示
             If m_FrmCrViewer Is Nothing Then m_FrmCrViewer = New FrmCrViewerAna()
-            ' With no selection, an empty path is previewed. Otherwise the focused row is used, so
-            ' with several rows selected only one file is shown.
+            ' With no selection, an empty path is previewed. Otherwise the first selected row is
+            ' used, so with several rows selected only one file is shown.
             If Grd.SelectedIndices.Count = 0 Then
                 'ファイル未選択時：空プレビュー
                 m_FrmCrViewer.Preview(String.Empty, m_strSvrName.Trim, m_strDbName.Trim, m_strUsrName.Trim, m_strPassword.Trim)
             Else
                 'ファイル選択時:1ファイルのみプレビュー
-                m_FrmCrViewer.Preview(Grd.FocusedItem.SubItems(1).Text, m_strSvrName.Trim, m_strDbName.Trim, m_strUsrName.Trim, m_strPassword.Trim)
+                m_FrmCrViewer.Preview(Grd.SelectedItems(0).SubItems(1).Text, m_strSvrName.Trim, m_strDbName.Trim, m_strUsrName.Trim, m_strPassword.Trim)
             End If
 
         Catch ex As Exception

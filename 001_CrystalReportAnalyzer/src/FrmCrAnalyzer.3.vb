@@ -134,11 +134,11 @@ Partial Public Class FrmCrAnalyzer
 			Using sw As New StreamWriter(strFile, False)
 				sw.WriteLine(GetEncryptString(m_ChekString, System.Net.Dns.GetHostName))
 				' The line order here is the fixed layout IniFileRead expects: check code, server,
-				' database, user, password, width, height, folder.
+				' database, user, password (protected for this user by DPAPI), width, height, folder.
 				sw.WriteLine(m_strSvrName)
 				sw.WriteLine(m_strDbName)
 				sw.WriteLine(m_strUsrName)
-				sw.WriteLine(m_strPassword)
+				sw.WriteLine(Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(m_strPassword), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)))
 				Select Case Me.WindowState
 					Case FormWindowState.Maximized
 						' A width of "0" is the marker the reader treats as maximized.
@@ -194,7 +194,12 @@ Partial Public Class FrmCrAnalyzer
 				m_strSvrName = strData(1)
 				m_strDbName = strData(2)
 				m_strUsrName = strData(3)
-				m_strPassword = strData(4)
+				Try
+					m_strPassword = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(strData(4)), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+				Catch ex As Exception
+					' A file saved before the password was protected holds it as it was typed.
+					m_strPassword = strData(4)
+				End Try
 				If strData(5) = "0" Then
 					Me.WindowState = FormWindowState.Maximized
 				Else
@@ -289,7 +294,7 @@ Partial Public Class FrmCrAnalyzer
                                 m_dcmColCnt(20) += 1
 
                                 Dim SubRptDoc As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
-                                Dim appEx As ApplicationException = Nothing
+                                Dim appEx As Exception = Nothing
                                 ' Up to four attempts are made. The last exception is rethrown
                                 ' into the per-object Catch, which asks the user whether to
                                 ' continue.
@@ -450,9 +455,12 @@ Partial Public Class FrmCrAnalyzer
 				' オブジェクトプロパティからリビジョン番号を取得するブロック
 				Dim SheetApp As New DSOFile.OleDocumentProperties() ' Document summary information object
 				SheetApp.Open(strCrystalFilePath, True, DSOFile.dsoFileOpenOptions.dsoOptionOpenReadOnlyIfNoWriteAccess)
-				GrdSetText(intRow, 27, CStr(SheetApp.SummaryProperties.RevisionNumber))
-				GrdSetText(intRow, 28, CStr(SheetApp.SummaryProperties.TotalEditTime))
-				SheetApp.Close(False) ' Close document
+				Try
+					GrdSetText(intRow, 27, CStr(SheetApp.SummaryProperties.RevisionNumber))
+					GrdSetText(intRow, 28, CStr(SheetApp.SummaryProperties.TotalEditTime))
+				Finally
+					SheetApp.Close(False) ' Close document
+				End Try
 				SheetApp = Nothing
 
 				' The end time and "完了" are written only when every step succeeded. On failure,

@@ -24,8 +24,8 @@ Public Class FrmCrViewerAna
     '''--------------------------------------------------------------------
     Public Sub Preview(ByVal strFileName As String, ByVal strSvrName As String, ByVal strDbName As String, ByVal strUsrName As String, ByVal strPassword As String)
 
-        ' Any exception ends in a beep only; the form is then not shown and the stored connection
-        ' details keep their old values.
+        ' Any exception ends in a beep and its message; the form is then not shown and the stored
+        ' connection details keep their old values.
         Try
             'マウスカーソル変更
             Cursor.Current = Cursors.WaitCursor
@@ -90,6 +90,8 @@ Public Class FrmCrViewerAna
             Me.Show()
         Catch ex As Exception
             Beep()
+            Cursor.Current = Cursors.Default
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -114,7 +116,13 @@ Public Class FrmCrViewerAna
                 'レポートオブジェクトを生成
                 crd = New CrystalDecisions.CrystalReports.Engine.ReportDocument()
                 'レポートオブジェクトに定義ファイルパスを設定
-                crd.Load(strFileName)
+                Try
+                    crd.Load(strFileName)
+                Catch
+                    ' A file that can't be loaded is released before its error reaches Preview.
+                    crd.Dispose()
+                    Throw
+                End Try
             End If
         End If
 

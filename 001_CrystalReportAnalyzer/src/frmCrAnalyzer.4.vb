@@ -260,6 +260,10 @@ Partial Public Class FrmCrAnalyzer
 
             'SQL構文は:- -、式は/ / 。　
 
+            ' In SQL and the Crystal syntax a single quote opens a string. Such a literal becomes a
+            ' double-quoted one of the same length, so that the comment search below skips it.
+            If blnSqlSyntax OrElse DocMst.LastGetFormulaSyntax = 0 Then strLine = System.Text.RegularExpressions.Regex.Replace(strLine, "'[^']*'|""[^""]*""", Function(m) If(m.Value.StartsWith("'"), Chr(34) & m.Value.Substring(1, m.Length - 2).Replace(Chr(34), "X") & Chr(34), m.Value))
+
             'コメントアウトに変換
             If blnSqlSyntax Then
 
@@ -296,7 +300,7 @@ Partial Public Class FrmCrAnalyzer
 
             'カウント対象をコード部にする
             For m_CurIdx As Integer = 0 To strCode.Length - 1 Step 1
-                If str_code <> String.Empty Then
+                If m_CurIdx > 0 Then
                     str_code += Chr(34)
                 End If
                 If (m_CurIdx + 1) Mod 2 <> 0 Then

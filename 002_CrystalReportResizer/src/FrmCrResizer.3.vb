@@ -162,6 +162,7 @@ Partial Public Class FrmCrResizer
         End If
 
         Me.m_timerDelegate = Nothing
+        If Not Me.m_timer Is Nothing Then Me.m_timer.Dispose()
         Me.m_timer = Nothing
         Me.m_fbd = Nothing
         Me.m_ofd = Nothing

@@ -49,9 +49,9 @@ Partial Public Class FrmCrResizer
             Dim strPathOrg As String = Grd.SelectedItems(0).SubItems(1).Text
 
             Dim strPathNew As String = String.Empty
-            ' The converted path is passed only for a row marked complete, so that it points at a
-            ' file produced in this session.
-            If Grd.FocusedItem.SubItems(6).Text = "完了" Then strPathNew = GetFileNewPath(strPathOrg)
+            ' The converted path is passed only when the selected row is marked complete, so that
+            ' it points at a file produced in this session.
+            If Grd.SelectedItems(0).SubItems(6).Text = "完了" Then strPathNew = GetFileNewPath(strPathOrg)
             '変換後のファイルが存在する場合のみ
             m_FrmCrViewer.Preview(strPathOrg, strPathNew, m_strSvrName.Trim(), m_strDbName.Trim(), m_strUsrName.Trim(), _
                                   m_strPassword.Trim(), Nothing)
@@ -585,14 +585,22 @@ Partial Public Class FrmCrResizer
                 chkSection.Checked = False
             Else
                 Cursor.Current = Cursors.WaitCursor
-                Using rptDoc As New ReportDocument
-                    rptDoc.Load(strPath)
-                    For intSection As Integer = 0 To rptDoc.ReportDefinition.Sections.Count - 1
-                        lstSection.Items.Add(rptDoc.ReportDefinition.Sections(intSection).Name)
-                    Next
-                    rptDoc.Close()
-                    rptDoc.Dispose()
-                End Using
+                Try
+                    Using rptDoc As New ReportDocument
+                        rptDoc.Load(strPath)
+                        For intSection As Integer = 0 To rptDoc.ReportDefinition.Sections.Count - 1
+                            lstSection.Items.Add(rptDoc.ReportDefinition.Sections(intSection).Name)
+                        Next
+                        rptDoc.Close()
+                        rptDoc.Dispose()
+                    End Using
+                Catch ex As Exception
+                    ' A file that can't be read is answered like a missing one.
+                    Cursor.Current = Cursors.Default
+                    MsgBox(ex.Message, MsgBoxStyle.OkOnly, "確認")
+                    lstSection.Items.Add("取得出来ません。")
+                    chkSection.Checked = False
+                End Try
                 Cursor.Current = Cursors.Default
             End If
         End If
@@ -612,6 +620,8 @@ Partial Public Class FrmCrResizer
             ' btnFont_Click is guarded by the same flag, so it is set back before the call.
             m_blnEventEnabled = True
             btnFont_Click(Nothing, Nothing)
+            ' A cancelled dialog leaves no font chosen, so the box is unticked again.
+            If btnFont.Text = "変更なし" Then chkFont.Checked = False
         End If
         m_blnEventEnabled = True
     End Sub

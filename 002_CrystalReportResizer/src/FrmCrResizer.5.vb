@@ -187,7 +187,8 @@ Partial Public Class FrmCrResizer
                 sw.WriteLine(m_strSvrName)
                 sw.WriteLine(m_strDbName)
                 sw.WriteLine(m_strUsrName)
-                sw.WriteLine(m_strPassword)
+                ' The password is kept protected for this user by DPAPI, not as it was typed.
+                sw.WriteLine(Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(m_strPassword), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)))
 
                 'ウィンドウステータス
                 Select Case Me.WindowState
@@ -293,7 +294,12 @@ Partial Public Class FrmCrResizer
                 m_strSvrName = aryText(25)
                 m_strDbName = aryText(26)
                 m_strUsrName = aryText(27)
-                m_strPassword = aryText(28)
+                Try
+                    m_strPassword = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(aryText(28)), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+                Catch ex As Exception
+                    ' A file saved before the password was protected holds it as it was typed.
+                    m_strPassword = aryText(28)
+                End Try
 
                 'ウィンドウステータス
                 If aryText(29) = "0" Then

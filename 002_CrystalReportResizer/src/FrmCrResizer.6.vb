@@ -185,7 +185,7 @@ Partial Public Class FrmCrResizer
                             Case ReportObjectKind.SubreportObject                       'サブレポート
                                 Dim RSub As SubreportObject
                                 Dim DocSub As ReportDocument = Nothing
-                                Dim errS As ApplicationException = Nothing
+                                Dim errS As Exception = Nothing
                                 RSub = DirectCast(RObj, CrystalDecisions.CrystalReports.Engine.SubreportObject)
                                 RefreshSts("サブレポート:" & RSub.Name)
                                 RSub.Top = RSub.Top * m_dblZoomH
@@ -199,7 +199,7 @@ Partial Public Class FrmCrResizer
                                         errS = Nothing
                                         Exit For
                                     Catch errT As Exception
-                                        errS = CType(errT, ApplicationException)
+                                        errS = errT
                                     End Try
                                 Next
 
@@ -311,8 +311,9 @@ Partial Public Class FrmCrResizer
             GetNewFont = CType(objFnt.Clone, System.Drawing.Font)
 
             ' Width is measured on the form's screen Graphics, so the result follows the display,
-            ' not the printer.
-            Dim sngW As Single = CreateGraphics.MeasureString(m_strBaseString, GetNewFont).Width
+            ' not the printer. One Graphics serves every step and is released at the end.
+            Dim objGraphics As Graphics = CreateGraphics()
+            Dim sngW As Single = objGraphics.MeasureString(m_strBaseString, GetNewFont).Width
             ' The target is the base string's width times the width ratio. For example, 200 px at
             ' 0.8 gives 160 px.
             Dim sngPerfectW As Single = (sngW * dblZoomW)                 '理想的な幅
@@ -326,7 +327,7 @@ Partial Public Class FrmCrResizer
                     ' A negative size is replaced by 0.1 before a Font is built.
                     If sngSize < 0 Then sngSize = 0.1
                     GetNewFont = New Drawing.Font(GetNewFont.Name, sngSize, GetNewFont.Style, GetNewFont.Unit, GetNewFont.GdiCharSet)
-                    sngW = CreateGraphics.MeasureString(m_strBaseString, GetNewFont).Width
+                    sngW = objGraphics.MeasureString(m_strBaseString, GetNewFont).Width
                 Loop
             Else                                                                                    '拡大の場合
                 ' Grows in 0.1 pt steps until the width first exceeds the target. A ratio of
@@ -334,12 +335,14 @@ Partial Public Class FrmCrResizer
                 Do Until sngW > sngPerfectW
                     sngSize += 0.1
                     GetNewFont = New System.Drawing.Font(GetNewFont.Name, sngSize, GetNewFont.Style, GetNewFont.Unit, GetNewFont.GdiCharSet)
-                    sngW = Me.CreateGraphics.MeasureString(m_strBaseString, GetNewFont).Width
+                    sngW = objGraphics.MeasureString(m_strBaseString, GetNewFont).Width
                 Loop
                 ' Backing off one step returns the largest size that still fits. For example, if
                 ' 12.1 pt overshoots, 12.0 pt is kept.
                 GetNewFont = New System.Drawing.Font(GetNewFont.Name, sngSize - 0.1, GetNewFont.Style, GetNewFont.Unit, GetNewFont.GdiCharSet)
             End If
+
+            objGraphics.Dispose()
 
             ' Add is reached only after a cache miss, so the key is never a duplicate.
             hshFtSz.Add(objFnt, GetNewFont)
@@ -373,10 +376,10 @@ Partial Public Class FrmCrResizer
     ''' </summary>
     ''' <param name="strFiles"></param>
     Private Sub GrdAddFiles(strFiles() As String)
+        Dim cr As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
             Dim tmpFile, strSize, strPaperSize, strTitle As String
             Dim intIndex, intLoop, intSubs As Integer
-            Dim cr As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim flgRptExists As Boolean
 
             Grd.SelectedIndices.Clear()
@@ -463,8 +466,13 @@ Partial Public Class FrmCrResizer
                 lstSection.Items.Clear()
             End If
         Catch ex As Exception
-            ' Any exception ends the whole batch quietly. Files after the failing one are not
-            ' added and no message is shown.
+            ' Any exception ends the whole batch: files after the failing one are not added, the
+            ' report being read is released and the message names the failure.
+            If cr IsNot Nothing Then
+                cr.Close()
+                cr.Dispose()
+            End If
+            MsgBox(ex.Message)
             Exit Sub
         Finally
             Cursor.Current = Cursors.Default

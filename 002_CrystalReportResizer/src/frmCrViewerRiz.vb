@@ -144,13 +144,19 @@ Public Class FrmCrViewerRiz
     Public Function GetRptDoc(ByVal strFileName As String) As ReportDocument
         Dim rptDoc As ReportDocument = Nothing
         ' Nothing and empty names both compare equal to String.Empty here and return Nothing
-        ' without a message; errors from Load propagate.
+        ' without a message; errors from Load propagate once the new document is released.
         If strFileName <> String.Empty Then
             If System.IO.File.Exists(strFileName) = False Then
                 MessageBox.Show("ファイルが存在しません。" + vbCrLf + strFileName, "確認")
             Else
                 rptDoc = New ReportDocument
-                rptDoc.Load(strFileName)
+                Try
+                    rptDoc.Load(strFileName)
+                Catch
+                    ' A file that can't be loaded is released before its error goes on.
+                    rptDoc.Dispose()
+                    Throw
+                End Try
             End If
         End If
         Return rptDoc
@@ -211,12 +217,17 @@ Public Class FrmCrViewerRiz
         Dim files As String() = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
 
         ' Only the first dropped file is used, and it is always loaded from file, even in the new
-        ' pane.
-        If sender Is Me.crvOld Then
-            Me.Preview_Sub(Me.crvOld, files(0), Me.m_strSvrName, Me.m_strDbName, Me.m_strUsrName, Me.m_strPassword)
-        Else
-            Me.Preview_Sub(Me.crvNew, files(0), Me.m_strSvrName, Me.m_strDbName, Me.m_strUsrName, Me.m_strPassword)
-        End If
+        ' pane. A file that can't be loaded leaves the pane empty and shows its message.
+        Try
+            If sender Is Me.crvOld Then
+                Me.Preview_Sub(Me.crvOld, files(0), Me.m_strSvrName, Me.m_strDbName, Me.m_strUsrName, Me.m_strPassword)
+            Else
+                Me.Preview_Sub(Me.crvNew, files(0), Me.m_strSvrName, Me.m_strDbName, Me.m_strUsrName, Me.m_strPassword)
+            End If
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
 End Class
