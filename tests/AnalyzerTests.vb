@@ -39,12 +39,12 @@ Public Class AnalyzerTests
 
     Private Const Formula As String = "x = ""a b"" // note" & vbCrLf & vbTab & "If y Then 1 Else 0"
 
-    ''' <summary>// starts a comment in the Crystal syntax (0) only, and -- in SQL; there a single quote
-    ''' opens a string, and a line may begin with one.</summary>
+    ''' <summary>// starts a comment in the Crystal syntax (0) only, and -- in SQL; in both a single
+    ''' quote opens a string.</summary>
     <Theory>
     <InlineData(0, False, Formula, "2,2,0,9,1,2,35,28,7")>
     <InlineData(1, False, Formula, "2,0,2,12,1,2,35,35,0")>
-    <InlineData(0, False, """a b"" & 'c // d' // it's", "1,1,0,3,0,1,24,17,7")>
+    <InlineData(0, False, "x = 'a // b' // it's", "1,1,0,3,0,1,20,13,7")>
     <InlineData(1, True, "x = 'a b' -- it's", "0,0,0,3,0,1,17,10,7")>
     Public Sub FormulaAnalysisCountsLinesCodeCommentWordsAndBranches(ByVal syntax As Integer, ByVal sql As Boolean, ByVal text As String, ByVal expected As String)
         Dim frm As FrmCrAnalyzer = NewAnalyzer()
