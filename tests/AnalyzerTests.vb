@@ -184,7 +184,7 @@ Public Class AnalyzerTests
     Public Sub CloseUnlicensedWritesNoIni()
         Dim frm As FrmCrAnalyzer = NewAnalyzer()
         ShowInHost(GetPrivate(frm, "btnCredit"))
-        CallPrivate(frm, "FrmCrResizer_FormClosing", frm, New FormClosingEventArgs(CloseReason.UserClosing, False))
+        CallPrivate(frm, "FrmCrAnalyzer_FormClosing", frm, New FormClosingEventArgs(CloseReason.UserClosing, False))
         Assert.False(File.Exists(Path.Combine(Application.StartupPath, Path.GetFileNameWithoutExtension(Application.ExecutablePath) & ".ini")))
     End Sub
 

@@ -48,7 +48,7 @@ Partial Public Class FrmCrAnalyzer
         Grd.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
         ' The path column is widened after the autosize, which would otherwise size it to its
         ' header.
-        Grd.Columns(1).Width = 300
+        Grd.Columns(m_ColIdx.Nm).Width = 300
 
         'グリッドカラム数に合わせ配列を生成
         ReDim m_dcmColCnt(GetType(m_ColIdx).GetFields.Count - 1)
@@ -91,7 +91,7 @@ Partial Public Class FrmCrAnalyzer
     ''' <param name="sender">イベント発生元</param>
     ''' <param name="e">イベント引数</param>
     ''' <remarks></remarks>
-    Private Sub FrmCrResizer_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmCrAnalyzer_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         ' Settings are read in Shown, after Load has built the list and the colour and size
         ' tables.
         IniFileRead()
@@ -103,7 +103,7 @@ Partial Public Class FrmCrAnalyzer
     ''' <param name="sender">送出オブジェクト</param>
     ''' <param name="e">イベント引数</param>
     ''' <remarks></remarks>
-    Private Sub FrmCrResizer_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmCrAnalyzer_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         'ライセンス登録済みの場合
         If btnCredit.Visible = False Then
             ' Settings are saved on close only once a licence is registered, which is when the
@@ -302,7 +302,7 @@ Partial Public Class FrmCrAnalyzer
                 m_FrmCrViewer.Preview(String.Empty, m_strSvrName.Trim, m_strDbName.Trim, m_strUsrName.Trim, m_strPassword.Trim)
             Else
                 'ファイル選択時:1ファイルのみプレビュー
-                m_FrmCrViewer.Preview(Grd.SelectedItems(0).SubItems(1).Text, m_strSvrName.Trim, m_strDbName.Trim, m_strUsrName.Trim, m_strPassword.Trim)
+                m_FrmCrViewer.Preview(Grd.SelectedItems(0).SubItems(m_ColIdx.Nm).Text, m_strSvrName.Trim, m_strDbName.Trim, m_strUsrName.Trim, m_strPassword.Trim)
             End If
 
         Catch ex As Exception
@@ -369,11 +369,11 @@ Partial Public Class FrmCrAnalyzer
             RefreshSts("準備中です...")
 
             '処理スレッドスタート
-            Dim j1 As New Thread(AddressOf Me.AnalyzeMain)
+            Dim AnalyzeThread As New Thread(AddressOf Me.AnalyzeMain)
             ' As a background thread, the worker does not keep the process alive if the form is
             ' closed during analysis.
-            j1.IsBackground = True
-            j1.Start()
+            AnalyzeThread.IsBackground = True
+            AnalyzeThread.Start()
 
         Catch ex As Exception
             '例外メッセージ出力
@@ -510,7 +510,7 @@ Partial Public Class FrmCrAnalyzer
 
             If File.Exists(strHlpFileName) = True Then
                 ' Process.Start opens the page through its shell file association.
-                Dim prsHelp As System.Diagnostics.Process = System.Diagnostics.Process.Start(strHlpFileName)
+                System.Diagnostics.Process.Start(strHlpFileName)
             Else
                 MsgBox("ヘルプファイルが見つかりません。" & vbCrLf & strHlpFileName)
             End If

@@ -45,7 +45,7 @@ Partial Public Class FrmCrAnalyzer
 			' The full path from column 1 is appended so that rows with equal sort values still
 			' get distinct keys and keep a stable order by path. SortedList.Add throws on a
 			' duplicate key, so two rows with the same path and the same value would fail here.
-			key = key & vbTab & Grd.Items(i).SubItems(1).Text
+			key = key & vbTab & Grd.Items(i).SubItems(m_ColIdx.Nm).Text
 			dct.Add(key, Grd.Items(i))
 		Next
 
@@ -257,41 +257,41 @@ Partial Public Class FrmCrAnalyzer
                         Select Case objReportObject.Kind
                             Case CrystalDecisions.Shared.ReportObjectKind.LineObject                ' 線オブジェクト
                                 Dim li As CrystalDecisions.CrystalReports.Engine.LineObject = CType(objReportObject, CrystalDecisions.CrystalReports.Engine.LineObject)
-                                m_dcmColCnt(12) += 1
-                                ' Index 13 counts lines that end in a different section from the
+                                m_dcmColCnt(m_ColIdx.Line) += 1
+                                ' LineS counts lines that end in a different section from the
                                 ' one they start in.
-                                If CType(li, CrystalDecisions.CrystalReports.Engine.DrawingObject).EndSectionName <> ts.Name Then m_dcmColCnt(13) += 1
+                                If li.EndSectionName <> ts.Name Then m_dcmColCnt(m_ColIdx.LineS) += 1
 
-                                ' Left equal to Right means vertical (14), Top equal to Bottom
-                                ' means horizontal (15). Diagonal lines are only counted in 12.
-                                If CType(li, CrystalDecisions.CrystalReports.Engine.ReportObject).Left = CType(li, CrystalDecisions.CrystalReports.Engine.DrawingObject).Right Then
-                                    RefreshSts("縦線:" & CType(li, CrystalDecisions.CrystalReports.Engine.ReportObject).Name)
-                                    m_dcmColCnt(14) += 1
-                                ElseIf CType(li, CrystalDecisions.CrystalReports.Engine.ReportObject).Top = CType(li, CrystalDecisions.CrystalReports.Engine.DrawingObject).Bottom Then
-                                    RefreshSts("横線:" & CType(li, CrystalDecisions.CrystalReports.Engine.ReportObject).Name)
-                                    m_dcmColCnt(15) += 1
+                                ' Left equal to Right means vertical (LineV), Top equal to Bottom
+                                ' means horizontal (LineH). Diagonal lines are only counted in Line.
+                                If li.Left = li.Right Then
+                                    RefreshSts("縦線:" & li.Name)
+                                    m_dcmColCnt(m_ColIdx.LineV) += 1
+                                ElseIf li.Top = li.Bottom Then
+                                    RefreshSts("横線:" & li.Name)
+                                    m_dcmColCnt(m_ColIdx.LineH) += 1
                                 End If
                                 li = Nothing
 
                             Case CrystalDecisions.Shared.ReportObjectKind.BoxObject                 ' BOXオブジェクト
-                                RefreshSts("ＢＯＸオブジェクト:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.BoxObject).Name)
-                                m_dcmColCnt(16) += 1
+                                RefreshSts("ＢＯＸオブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(m_ColIdx.Box) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.TextObject                ' テキストボックス
-                                RefreshSts("テキストボックス:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.TextObject).Name)
-                                m_dcmColCnt(17) += 1
+                                RefreshSts("テキストボックス:" & objReportObject.Name)
+                                m_dcmColCnt(m_ColIdx.Txt) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.FieldHeadingObject        ' フィールドヘッダオブジェクト
-                                RefreshSts("フィールドヘッダオブジェクト:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.FieldHeadingObject).Name)
-                                m_dcmColCnt(18) += 1
+                                RefreshSts("フィールドヘッダオブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(m_ColIdx.Fix) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.FieldObject               ' フィールドオブジェクト
-                                RefreshSts("フィールドオブジェクト:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.FieldObject).Name)
-                                m_dcmColCnt(19) += 1
+                                RefreshSts("フィールドオブジェクト:" & objReportObject.Name)
+                                m_dcmColCnt(m_ColIdx.Fil) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.SubreportObject ' サブレポート
-                                RefreshSts("サブレポート:" & CType(objReportObject, CrystalDecisions.CrystalReports.Engine.SubreportObject).Name)
-                                m_dcmColCnt(20) += 1
+                                RefreshSts("サブレポート:" & objReportObject.Name)
+                                m_dcmColCnt(m_ColIdx.SRpt) += 1
 
                                 Dim SubRptDoc As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
                                 Dim appEx As Exception = Nothing
@@ -314,33 +314,33 @@ Partial Public Class FrmCrAnalyzer
 
                             Case CrystalDecisions.Shared.ReportObjectKind.BlobFieldObject                  ' Blob
                                 RefreshSts("Blobオブジェクト:" & objReportObject.Name)
-                                m_dcmColCnt(21) += 1
+                                m_dcmColCnt(m_ColIdx.BFil) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.ChartObject                  ' Chart
                                 RefreshSts("チャートオブジェクト:" & objReportObject.Name)
-                                m_dcmColCnt(22) += 1
+                                m_dcmColCnt(m_ColIdx.Chart) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.CrossTabObject                  ' Cross Tab
                                 RefreshSts("クロスタブオブジェクト:" & objReportObject.Name)
-                                m_dcmColCnt(23) += 1
+                                m_dcmColCnt(m_ColIdx.Cros) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.MapObject                  ' Map
                                 RefreshSts("地図オブジェクト:" & objReportObject.Name)
-                                m_dcmColCnt(24) += 1
+                                m_dcmColCnt(m_ColIdx.Map) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.OlapGridObject                  ' OLAP
                                 RefreshSts("分析キューブオブジェクト:" & objReportObject.Name)
-                                m_dcmColCnt(25) += 1
+                                m_dcmColCnt(m_ColIdx.Olap) += 1
 
                             Case CrystalDecisions.Shared.ReportObjectKind.PictureObject ' Picture
                                 RefreshSts("画像オブジェクト:" & objReportObject.Name)
-                                m_dcmColCnt(26) += 1
+                                m_dcmColCnt(m_ColIdx.Pic) += 1
 
                         End Select
 
                         ' This counts every object reached, including kinds not listed above, but
                         ' not one whose processing threw first.
-                        m_dcmColCnt(11) += 1                ' 処理オブジェクト数
+                        m_dcmColCnt(m_ColIdx.All) += 1                ' 処理オブジェクト数
 
                     Catch ex As Exception
                         ' Answering No sets the cancel flag. This level and each caller stop at
@@ -351,7 +351,7 @@ Partial Public Class FrmCrAnalyzer
 
                 RefreshSts("セクション:" & ts.Name)
                 ' The section is not counted when cancellation exits through the Exit Sub above.
-                m_dcmColCnt(4) += 1
+                m_dcmColCnt(m_ColIdx.Sec) += 1
 
             Catch ex As Exception
                 If MsgBox(ex.Message & vbCrLf & "ドキュメント:" & Doc.Name & vbCrLf & "セクション:" & ts.Name & vbCrLf & "このまま処理を続行しますか？" & vbCrLf, vbYesNo, "確認") = MsgBoxResult.No Then m_blnCancel = True ' Cancelフラグ設定
@@ -360,18 +360,18 @@ Partial Public Class FrmCrAnalyzer
 
 		' Tables, fields and data definition counts are only added when the section loop finishes
 		' without cancelling.
-		m_dcmColCnt(2) += Doc.Database.Tables.Count
+		m_dcmColCnt(m_ColIdx.Tbl) += Doc.Database.Tables.Count
 		' DB関係の処理
 		For Each ta As CrystalDecisions.CrystalReports.Engine.Table In Doc.Database.Tables					' テーブルループ
 			RefreshSts("テーブル:" & ta.Name)
-			m_dcmColCnt(3) += ta.Fields.Count
+			m_dcmColCnt(m_ColIdx.TblMem) += ta.Fields.Count
 		Next
-		m_dcmColCnt(5) += Doc.DataDefinition.Groups.Count
-		m_dcmColCnt(6) += Doc.DataDefinition.SortFields.Count
-		m_dcmColCnt(7) += Doc.DataDefinition.FormulaFields.Count
-		m_dcmColCnt(8) += Doc.DataDefinition.ParameterFields.Count
-		m_dcmColCnt(9) += Doc.DataDefinition.RunningTotalFields.Count
-		m_dcmColCnt(10) += Doc.DataDefinition.SQLExpressionFields.Count
+		m_dcmColCnt(m_ColIdx.Grp) += Doc.DataDefinition.Groups.Count
+		m_dcmColCnt(m_ColIdx.Sort) += Doc.DataDefinition.SortFields.Count
+		m_dcmColCnt(m_ColIdx.FilFmr) += Doc.DataDefinition.FormulaFields.Count
+		m_dcmColCnt(m_ColIdx.FilPrm) += Doc.DataDefinition.ParameterFields.Count
+		m_dcmColCnt(m_ColIdx.FilSum) += Doc.DataDefinition.RunningTotalFields.Count
+		m_dcmColCnt(m_ColIdx.FilSql) += Doc.DataDefinition.SQLExpressionFields.Count
 
 	End Sub
 
@@ -384,15 +384,15 @@ Partial Public Class FrmCrAnalyzer
 
 		Try
 			m_blnCancel = False            ' Cancelフラグ解除↓
-			GrdSetText(intRow, 46, Now.ToString("HH:mm:ss"))
-			GrdSetText(intRow, 47, String.Empty)
-			GrdSetText(intRow, 48, "分析中")
-			GrdSetText(intRow, 49, String.Empty)
+			GrdSetText(intRow, m_ColIdx.St, Now.ToString("HH:mm:ss"))
+			GrdSetText(intRow, m_ColIdx.Ed, String.Empty)
+			GrdSetText(intRow, m_ColIdx.Sts, "分析中")
+			GrdSetText(intRow, m_ColIdx.Cmt, String.Empty)
 
 			' The counters are cleared for each file because AnalyzeObjects only adds to them.
 			Array.Clear(m_dcmColCnt, 0, m_dcmColCnt.Length)		' 各種カウント初期化
 
-			Dim strCrystalFilePath As String = GrdGetText(intRow, 1)		' フルパス取得
+			Dim strCrystalFilePath As String = GrdGetText(intRow, m_ColIdx.Nm)		' フルパス取得
             Dim d As CrystalDecisions.CrystalReports.Engine.ReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument ' レポートドキュメントオブジェクト
 			Dim rpt As CRAXDDRT.Report = Nothing				'　レポート オブジェクト
 			Try
@@ -402,19 +402,19 @@ Partial Public Class FrmCrAnalyzer
 				rpt = m_CRApp.OpenReport(strCrystalFilePath, 1)      ' レポートオープン(UnloadするDocumentを引数で返す)
 				AnalyzeReport(rpt, rpt)
 				Invoke(New Action(Of Control)(Sub(con As Control) con.Controls.Add(Grd)), Me)	' For文を実行するうえで必要な操作
-				Dim int As Integer = 2
+				Dim intCol As Integer = 2
 				' Counter index i is written to grid column i. Columns 0 and 1 are skipped, and
 				' zero counts leave the cell blank.
-				While int <= m_dcmColCnt.Length - 1
-					If m_dcmColCnt(int) > 0 Then GrdSetText(intRow, int, m_dcmColCnt(int).ToString("#,##0"))
-					int += 1
+				While intCol <= m_dcmColCnt.Length - 1
+					If m_dcmColCnt(intCol) > 0 Then GrdSetText(intRow, intCol, m_dcmColCnt(intCol).ToString("#,##0"))
+					intCol += 1
 				End While
 
 				' プレビューラスト計算
-				If m_dcmColCnt(43) = 0 Then
-					GrdSetText(intRow, 45, CDec("100.00"))
+				If m_dcmColCnt(m_ColIdx.FrmCode) = 0 Then
+					GrdSetText(intRow, m_ColIdx.FrmRto, CDec("100.00"))
 				Else
-					GrdSetText(intRow, 45, CDec(CDec(m_dcmColCnt(44) / m_dcmColCnt(43) * 100).ToString("##0.00")))
+					GrdSetText(intRow, m_ColIdx.FrmRto, CDec((m_dcmColCnt(m_ColIdx.FrmCmt) / m_dcmColCnt(m_ColIdx.FrmCode) * 100).ToString("##0.00")))
 				End If
 
 				' 用紙の種類
@@ -426,7 +426,7 @@ Partial Public Class FrmCrAnalyzer
 				End If
 				' This keeps the text after the last dot, upper-cased without "PAPER". For
 				' example, the enum name PaperA4 becomes "A4".
-				strPSize = strPSize.Split(CType(".", Char)).Last.ToUpper.Replace("PAPER", "")
+				strPSize = strPSize.Split("."c).Last.ToUpper.Replace("PAPER", "")
 
 				' 用紙方向
 				Dim strPrintDirection As String = String.Empty
@@ -441,23 +441,23 @@ Partial Public Class FrmCrAnalyzer
 				Else
 					strPrintDirection = "縦"
 				End If
-				GrdSetText(intRow, 31, strPSize & "/" & strPrintDirection)
+				GrdSetText(intRow, m_ColIdx.Ppi, strPSize & "/" & strPrintDirection)
 
                 ' 上下左右の余白
-                GrdSetText(intRow, 32, (d.PrintOptions.PageMargins.topMargin / 567).ToString("#,##0.00"))
-                GrdSetText(intRow, 33, (d.PrintOptions.PageMargins.bottomMargin / 567).ToString("#,##0.00"))
-                GrdSetText(intRow, 34, (d.PrintOptions.PageMargins.leftMargin / 567).ToString("#,##0.00"))
-                GrdSetText(intRow, 35, (d.PrintOptions.PageMargins.rightMargin / 567).ToString("#,##0.00"))
+                GrdSetText(intRow, m_ColIdx.PmUp, (d.PrintOptions.PageMargins.topMargin / 567).ToString("#,##0.00"))
+                GrdSetText(intRow, m_ColIdx.PmDw, (d.PrintOptions.PageMargins.bottomMargin / 567).ToString("#,##0.00"))
+                GrdSetText(intRow, m_ColIdx.PmLt, (d.PrintOptions.PageMargins.leftMargin / 567).ToString("#,##0.00"))
+                GrdSetText(intRow, m_ColIdx.PmRt, (d.PrintOptions.PageMargins.rightMargin / 567).ToString("#,##0.00"))
 
-				GrdSetText(intRow, 29, IO.File.GetCreationTime(strCrystalFilePath).ToString)              'FileSystemInfoのフィールドがおかしいため
-				GrdSetText(intRow, 30, IO.File.GetLastWriteTime(strCrystalFilePath).ToString)			  'FileSystemInfoのフィールドがおかしいため
+				GrdSetText(intRow, m_ColIdx.DtCre, IO.File.GetCreationTime(strCrystalFilePath).ToString)              'FileSystemInfoのフィールドがおかしいため
+				GrdSetText(intRow, m_ColIdx.DtUpd, IO.File.GetLastWriteTime(strCrystalFilePath).ToString)			  'FileSystemInfoのフィールドがおかしいため
 
 				' オブジェクトプロパティからリビジョン番号を取得するブロック
 				Dim SheetApp As New DSOFile.OleDocumentProperties() ' Document summary information object
 				SheetApp.Open(strCrystalFilePath, True, DSOFile.dsoFileOpenOptions.dsoOptionOpenReadOnlyIfNoWriteAccess)
 				Try
-					GrdSetText(intRow, 27, CStr(SheetApp.SummaryProperties.RevisionNumber))
-					GrdSetText(intRow, 28, CStr(SheetApp.SummaryProperties.TotalEditTime))
+					GrdSetText(intRow, m_ColIdx.EdtCnt, CStr(SheetApp.SummaryProperties.RevisionNumber))
+					GrdSetText(intRow, m_ColIdx.TtlTm, CStr(SheetApp.SummaryProperties.TotalEditTime))
 				Finally
 					SheetApp.Close(False) ' Close document
 				End Try
@@ -465,13 +465,13 @@ Partial Public Class FrmCrAnalyzer
 
 				' The end time and "完了" are written only when every step succeeded. On failure,
 				' column 48 stays "分析中" and column 49 gets the message.
-				GrdSetText(intRow, 47, Now.ToString("HH:mm:ss"))
-				GrdSetText(intRow, 48, "完了")
-				GrdSetText(intRow, 49, String.Empty)
-				RefreshSts("完了しました。" & Chr(34) & GrdGetText(intRow, 1) & Chr(34))
+				GrdSetText(intRow, m_ColIdx.Ed, Now.ToString("HH:mm:ss"))
+				GrdSetText(intRow, m_ColIdx.Sts, "完了")
+				GrdSetText(intRow, m_ColIdx.Cmt, String.Empty)
+				RefreshSts("完了しました。" & Chr(34) & GrdGetText(intRow, m_ColIdx.Nm) & Chr(34))
 
 			Catch ex As Exception
-				GrdSetText(intRow, 49, ex.Message)
+				GrdSetText(intRow, m_ColIdx.Cmt, ex.Message)
 			End Try
 
 			' The release steps run whether or not loading and analysis succeeded.
@@ -484,7 +484,7 @@ Partial Public Class FrmCrAnalyzer
 			Invoke(New Action(Of Control)(Sub(con As Control) con.Controls.Add(Grd)), Me)	' For文を実行するうえで必要な操作
 
 		Catch ex As Exception
-			GrdSetText(intRow, 49, ex.Message)
+			GrdSetText(intRow, m_ColIdx.Cmt, ex.Message)
 			' The event flag is set back on only when this outer Catch is reached.
 			m_blnEventEnabled = True            ' イベント実行制御フラグON
 		End Try

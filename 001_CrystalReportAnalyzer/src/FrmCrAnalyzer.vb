@@ -240,23 +240,23 @@ Partial Public Class FrmCrAnalyzer
         Me.m_objFomuraYmd(14, 1) = CType(133, CRAXDDRT.CRDateFieldFormatConditionFormulaType)
 
         Me.m_objFomuraTme(0, 0) = "記号の位置                    "
-        Me.m_objFomuraTme(0, 1) = CType(161, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(0, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crAMPMFormatConditionFormulaType
         Me.m_objFomuraTme(1, 0) = "午前                          "
-        Me.m_objFomuraTme(1, 1) = CType(166, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(1, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crAMStringConditionFormulaType
         Me.m_objFomuraTme(2, 0) = "時                            "
-        Me.m_objFomuraTme(2, 1) = CType(162, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(2, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crHourFormatConditionFormulaType
         Me.m_objFomuraTme(3, 0) = "時/分の区切り                 "
-        Me.m_objFomuraTme(3, 1) = CType(168, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(3, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crHourMinuteSeparatorConditionFormulaType
         Me.m_objFomuraTme(4, 0) = "分                            "
-        Me.m_objFomuraTme(4, 1) = CType(163, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(4, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crMinuteFormatConditionFormulaType
         Me.m_objFomuraTme(5, 0) = "分/秒の区切り                 "
-        Me.m_objFomuraTme(5, 1) = CType(167, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(5, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crMinuteSecondSeparatorConditionFormulaType
         Me.m_objFomuraTme(6, 0) = "午後                          "
-        Me.m_objFomuraTme(6, 1) = CType(165, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(6, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crPMStringConditionFormulaType
         Me.m_objFomuraTme(7, 0) = "秒                            "
-        Me.m_objFomuraTme(7, 1) = CType(164, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(7, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crSecondFormatConditionFormulaType
         Me.m_objFomuraTme(8, 0) = "12時間制                      "
-        Me.m_objFomuraTme(8, 1) = CType(160, CRAXDDRT.CRTimeFieldFormatConditionFormulaType)
+        Me.m_objFomuraTme(8, 1) = CRAXDDRT.CRTimeFieldFormatConditionFormulaType.crTimeBaseConditionFormulaType
 
         Me.m_objFomuraNum(0, 0) = "通貨記号を使用可能にする      "
         Me.m_objFomuraNum(0, 1) = CType(104, CRAXDDRT.CRNumericFieldFormatConditionFormulaType)
@@ -305,7 +305,7 @@ Partial Public Class FrmCrAnalyzer
         Me.m_objFomuraFnt(5, 1) = CType(185, CRAXDDRT.CRFontColorConditionFormulaType)
 
         Me.m_objFomuraInd(0, 0) = "テキストの形式                "
-        Me.m_objFomuraInd(0, 1) = CType(200, CRAXDDRT.CRStringFieldConditionFormulaType)
+        Me.m_objFomuraInd(0, 1) = CRAXDDRT.CRStringFieldConditionFormulaType.crTextInterpretationConditionFormulaType
 
         ' Hyperlink uses a CRObjectFormatConditionFormulaType value (67), but it is kept in its
         ' own one-row table rather than in m_objFomuraCmn.

@@ -206,8 +206,6 @@ Partial Public Class FrmCrAnalyzer
                                ByVal enmArray(,) As Object,
                                Optional ByVal strFiledType As String = "")
 
-        Dim strFomura As String = String.Empty
-
         ' Column 1 of each row holds the value passed to ConditionFormula.
         For fldIdx As Integer = 0 To enmArray.GetUpperBound(0)
 
@@ -218,9 +216,8 @@ Partial Public Class FrmCrAnalyzer
                 ' fails for types the object does not support. Such a failure is treated as having
                 ' no formula.
                 Try
-                    Dim objTarget As Object = ObjRpt
                     '条件式 'ConditionFormula
-                    conditionFormula = objTarget.ConditionFormula(CInt(enmArray(fldIdx, 1)))
+                    conditionFormula = ObjRpt.ConditionFormula(CInt(enmArray(fldIdx, 1)))
                 Catch ex As Exception
                     conditionFormula = String.Empty
                 End Try
@@ -256,7 +253,7 @@ Partial Public Class FrmCrAnalyzer
 
             If strLine = String.Empty Then Continue For
             ' Blank lines are skipped before any counter changes, so they add to no total.
-            m_dcmColCnt(41) += 1
+            m_dcmColCnt(m_ColIdx.FrmRows) += 1
 
             'SQL構文は:- -、式は/ / 。　
 
@@ -275,15 +272,15 @@ Partial Public Class FrmCrAnalyzer
             Else
 
                 ' The syntax is read from DocMst, not Doc, so formulas in subreports are counted
-                ' under the main report's syntax. Slots 37 and 38 line up with the CrCode and
-                ' VbCode columns. SQL lines add to neither of them, nor to slot 36.
+                ' under the main report's syntax. SQL lines add to neither CrCode nor VbCode, nor
+                ' to Fomura.
                 If DocMst.LastGetFormulaSyntax = 0 Then
                     strLine = strLine.Replace("//", "'X")
-                    m_dcmColCnt(36) += 1
-                    m_dcmColCnt(37) += 1
+                    m_dcmColCnt(m_ColIdx.Fomura) += 1
+                    m_dcmColCnt(m_ColIdx.CrCode) += 1
                 Else
-                    m_dcmColCnt(36) += 1
-                    m_dcmColCnt(38) += 1
+                    m_dcmColCnt(m_ColIdx.Fomura) += 1
+                    m_dcmColCnt(m_ColIdx.VbCode) += 1
                 End If
 
             End If
@@ -322,9 +319,9 @@ Partial Public Class FrmCrAnalyzer
                 str_code += strCode(m_CurIdx)
             Next
 
-            m_dcmColCnt(42) += strLine.Length
-            m_dcmColCnt(43) += str_code.Length
-            m_dcmColCnt(44) += str_comment.Length
+            m_dcmColCnt(m_ColIdx.FrmChrs) += strLine.Length
+            m_dcmColCnt(m_ColIdx.FrmCode) += str_code.Length
+            m_dcmColCnt(m_ColIdx.FrmCmt) += str_comment.Length
 
             If str_code <> String.Empty Then
                 ' Operators are padded, and brackets and commas become spaces, so the text splits
@@ -342,9 +339,9 @@ Partial Public Class FrmCrAnalyzer
 
                 For Each strword As String In str_code.Split(Space(1))
                     If strword.Trim = String.Empty Then Continue For
-                    m_dcmColCnt(39) += 1
+                    m_dcmColCnt(m_ColIdx.FmrFct) += 1
                     ' The empty branches fall through to the keyword counter. Any other word
-                    ' leaves through Continue For after it has been counted in slot 39. The
+                    ' leaves through Continue For after it has been counted in FmrFct. The
                     ' compare ignores case.
                     If strword.Trim.ToUpper = "IF" Then
                     ElseIf strword.Trim.ToUpper = "SELECT" Then
@@ -354,7 +351,7 @@ Partial Public Class FrmCrAnalyzer
                     Else
                         Continue For
                     End If
-                    m_dcmColCnt(40) += 1
+                    m_dcmColCnt(m_ColIdx.FrmIf) += 1
                 Next
 
             End If
@@ -462,7 +459,7 @@ Partial Public Class FrmCrAnalyzer
         '行数を再設定
         For intLop As Integer = intRowSt To Grd.Items.Count - 1
             ' Numbers are 1-based. Pass the first changed index to leave earlier rows untouched.
-            Grd.Items(intLop).SubItems(0).Text = intLop + 1
+            Grd.Items(intLop).SubItems(m_ColIdx.Row).Text = intLop + 1
         Next
 
     End Sub
@@ -703,10 +700,6 @@ Partial Public Class FrmCrAnalyzer
         PmDw = 33
         PmLt = 34
         PmRt = 35
-        ''' <summary>
-        ''' Analyze_Fomura_Sub increments slots 36 to 44 of m_dcmColCnt by these literal indices.
-        ''' Renumbering this enum detaches those counts from their columns.
-        ''' </summary>
         Fomura = 36
         CrCode = 37
         VbCode = 38
