@@ -46,12 +46,12 @@ Partial Public Class FrmCrResizer
                                       m_strPassword.Trim(), Nothing)
                 Exit Try
             End If
-            Dim strPathOrg As String = Grd.SelectedItems(0).SubItems(1).Text
+            Dim strPathOrg As String = Grd.SelectedItems(0).SubItems(m_ColIdx.Nm).Text
 
             Dim strPathNew As String = String.Empty
             ' The converted path is passed only when the selected row is marked complete, so that
             ' it points at a file produced in this session.
-            If Grd.SelectedItems(0).SubItems(6).Text = "完了" Then strPathNew = GetFileNewPath(strPathOrg)
+            If Grd.SelectedItems(0).SubItems(m_ColIdx.Sts).Text = "完了" Then strPathNew = GetFileNewPath(strPathOrg)
             '変換後のファイルが存在する場合のみ
             m_FrmCrViewer.Preview(strPathOrg, strPathNew, m_strSvrName.Trim(), m_strDbName.Trim(), m_strUsrName.Trim(), _
                                   m_strPassword.Trim(), Nothing)
@@ -257,7 +257,7 @@ Partial Public Class FrmCrResizer
 
             If m_FrmCrViewer Is Nothing Then m_FrmCrViewer = New FrmCrViewerRiz()
             ' Row 0 exists here because btnReSize_Click refuses to start on an empty list.
-            m_FrmCrViewer.Preview(Grd.Items(0).SubItems(1).Text, _
+            m_FrmCrViewer.Preview(Grd.Items(0).SubItems(m_ColIdx.Nm).Text, _
                     "変換後", m_strSvrName.Trim(), m_strDbName.Trim(), m_strUsrName.Trim(), m_strPassword.Trim(), m_RptDocSumple)
             m_RptDocSumple = Nothing
         End If
@@ -276,13 +276,13 @@ Partial Public Class FrmCrResizer
 
             ' Column use: 1 is the source path, 4 the start time, 5 the end time, 6 the status and
             ' 7 the message.
-            GrdSetText(intRow, 4, Now.ToString("HH:mm:ss"))
-            GrdSetText(intRow, 5, String.Empty)
-            GrdSetText(intRow, 6, "変換中")
-            GrdSetText(intRow, 7, String.Empty)
+            GrdSetText(intRow, m_ColIdx.St, Now.ToString("HH:mm:ss"))
+            GrdSetText(intRow, m_ColIdx.Ed, String.Empty)
+            GrdSetText(intRow, m_ColIdx.Sts, "変換中")
+            GrdSetText(intRow, m_ColIdx.Cmt, String.Empty)
 
             'ファイル名取得
-            Dim strPath As String = GrdGetText(intRow, 1)
+            Dim strPath As String = GrdGetText(intRow, m_ColIdx.Nm)
             'ReportDocumentオブジェクトを作成
             Dim rptDoc As New ReportDocument
             cht = New Hashtable
@@ -320,7 +320,7 @@ Partial Public Class FrmCrResizer
                     Catch ex As Exception
                         ' A paper-size failure is only noted here and the row still gets saved.
                         ' Column 7 is overwritten later by the final status.
-                        GrdSetText(intRow, 7, "用紙サイズを設定出来ませんでした。:" & ex.Message)
+                        GrdSetText(intRow, m_ColIdx.Cmt, "用紙サイズを設定出来ませんでした。:" & ex.Message)
                     End Try
                 End If
 
@@ -370,27 +370,27 @@ Partial Public Class FrmCrResizer
                 ' row only.
                 m_strErrMsgRow = ex.Message
                 m_blnCancel = True
-                GrdSetText(intRow, 7, ex.Message)
+                GrdSetText(intRow, m_ColIdx.Cmt, ex.Message)
             End Try
 
-            GrdSetText(intRow, 5, Now.ToString("HH:mm:ss"))
+            GrdSetText(intRow, m_ColIdx.Ed, Now.ToString("HH:mm:ss"))
             ' The overall message keeps only the most recent row's error. ReSize_End only checks
             ' whether it is empty.
             If m_blnCancel = True Then
                 m_strErrMsgAll = m_strErrMsgRow
-                GrdSetText(intRow, 6, "×")
-                GrdSetText(intRow, 7, "変換中止:" & m_strErrMsgRow)
-                RefreshSts("変換中止:" & m_strErrMsgRow & """" & GrdGetText(intRow, 1) & """")
+                GrdSetText(intRow, m_ColIdx.Sts, "×")
+                GrdSetText(intRow, m_ColIdx.Cmt, "変換中止:" & m_strErrMsgRow)
+                RefreshSts("変換中止:" & m_strErrMsgRow & """" & GrdGetText(intRow, m_ColIdx.Nm) & """")
             ElseIf m_strErrMsgRow <> String.Empty Then
                 m_strErrMsgAll = m_strErrMsgRow
-                GrdSetText(intRow, 6, "×")
-                GrdSetText(intRow, 7, "保存失敗:" & m_strErrMsgRow)
-                RefreshSts("保存失敗:" & m_strErrMsgRow & """" & GrdGetText(intRow, 1) & """")
+                GrdSetText(intRow, m_ColIdx.Sts, "×")
+                GrdSetText(intRow, m_ColIdx.Cmt, "保存失敗:" & m_strErrMsgRow)
+                RefreshSts("保存失敗:" & m_strErrMsgRow & """" & GrdGetText(intRow, m_ColIdx.Nm) & """")
             Else
                 ' "完了" is the exact text that btnPreview_Click checks before it passes the
                 ' converted path to the viewer.
-                GrdSetText(intRow, 6, "完了")
-                GrdSetText(intRow, 7, "出力先:" & strPathNew)
+                GrdSetText(intRow, m_ColIdx.Sts, "完了")
+                GrdSetText(intRow, m_ColIdx.Cmt, "出力先:" & strPathNew)
                 RefreshSts("完了しました。""" & strPathNew & """")
             End If
 
@@ -410,8 +410,8 @@ Partial Public Class FrmCrResizer
                                              End Sub), Me)
 
         Catch ex As Exception
-            GrdSetText(intRow, 7, ex.Message)
-            RefreshSts(ex.Message & ":" & GrdGetText(intRow, 1) & """")
+            GrdSetText(intRow, m_ColIdx.Cmt, ex.Message)
+            RefreshSts(ex.Message & ":" & GrdGetText(intRow, m_ColIdx.Nm) & """")
         End Try
     End Sub
 #End Region
@@ -465,7 +465,7 @@ Partial Public Class FrmCrResizer
                     Path.GetFileNameWithoutExtension(Application.ExecutablePath) & Path.DirectorySeparatorChar & _
                     "index.htm"
             If File.Exists(strHelpPath) = True Then
-                Dim p As Process = Process.Start(strHelpPath)
+                Process.Start(strHelpPath)
             Else
                 MsgBox("ヘルプファイルが見つかりません。" & vbCrLf & strHelpPath)
             End If
@@ -576,7 +576,7 @@ Partial Public Class FrmCrResizer
             RefreshSts("セクション情報を取得中です...")
             ' Sections are read only from the file in the first row, and that list is offered for
             ' every file.
-            Dim strPath As String = Grd.Items(0).SubItems(1).Text  '先頭ファイル決定
+            Dim strPath As String = Grd.Items(0).SubItems(m_ColIdx.Nm).Text  '先頭ファイル決定
             lstSection.Items.Clear()
             If File.Exists(strPath) = False Then
                 MsgBox("ファイルが見つかりません。" & vbCrLf & """" & strPath & """", MsgBoxStyle.OkOnly, "確認")

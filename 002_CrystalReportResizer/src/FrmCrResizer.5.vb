@@ -23,7 +23,7 @@ Partial Public Class FrmCrResizer
         ' Sorting is always ascending, so clicking the same column again gives the same order.
         For Idx As Integer = 0 To Grd.Items.Count - 1
             Select Case e.Column
-                Case 0, 3
+                Case m_ColIdx.Row, m_ColIdx.SRpt
                     ' Numeric columns are padded so that text order follows number order. For
                     ' example, "3" becomes "         3" and sorts before "        12". Values of
                     ' 10 characters or more get no padding and sort as text. Non-numeric text
@@ -34,7 +34,7 @@ Partial Public Class FrmCrResizer
             End Select
 
             '2番目のソートキーを追加
-            strIns &= vbTab & Grd.Items(Idx).SubItems(1).Text
+            strIns &= vbTab & Grd.Items(Idx).SubItems(m_ColIdx.Nm).Text
             ' Column 1 is added as a tie-breaker. A key that still equals an earlier one makes
             ' SortedList.Add throw, and the list is not rebuilt.
             slIns.Add(strIns, Grd.Items(Idx))
@@ -168,22 +168,22 @@ Partial Public Class FrmCrResizer
                 sw.WriteLine(rdoFontDirect.Checked.ToString)
                 sw.WriteLine(rdoFontSize.Checked.ToString)
                 sw.WriteLine(numFontZoom.Value.ToString)
-                sw.WriteLine(TxtPoint.Text.ToString)
+                sw.WriteLine(TxtPoint.Text)
 
                 sw.WriteLine(chkFont.Checked.ToString)
-                sw.WriteLine(btnFont.Text.ToString)
+                sw.WriteLine(btnFont.Text)
 
                 '用紙設定
-                sw.WriteLine(cmbPaperSize.Text.ToString)
-                sw.WriteLine(cmbPaperOrient.Text.ToString)
+                sw.WriteLine(cmbPaperSize.Text)
+                sw.WriteLine(cmbPaperOrient.Text)
 
                 'パラメータ
                 sw.WriteLine(rdoOutAuto.Checked.ToString)
                 sw.WriteLine(rdoOutManual.Checked.ToString)
-                sw.WriteLine(txtOutPath.Text.ToString)
+                sw.WriteLine(txtOutPath.Text)
                 sw.WriteLine(chkOverWrite.Checked.ToString)
-                sw.WriteLine(txtPrefixLeft.Text.ToString)
-                sw.WriteLine(txtPrefixRight.Text.ToString)
+                sw.WriteLine(txtPrefixLeft.Text)
+                sw.WriteLine(txtPrefixRight.Text)
                 sw.WriteLine(m_strSvrName)
                 sw.WriteLine(m_strDbName)
                 sw.WriteLine(m_strUsrName)

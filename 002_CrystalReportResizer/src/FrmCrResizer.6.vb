@@ -114,7 +114,7 @@ Partial Public Class FrmCrResizer
                                     ElseIf rdoFontDirect.Checked Then                   '直接指定で再設定が必要な場合
                                         ' Direct mode scales by a percentage. For example, 10 pt
                                         ' with numFontZoom at 80 gives 8 pt.
-                                        sngFntSzNew = RText.Font.Size * Convert.ToSingle((CType(numFontZoom.Value, Decimal) / 100))
+                                        sngFntSzNew = RText.Font.Size * Convert.ToSingle(numFontZoom.Value / 100)
                                     ElseIf rdoFontSize.Checked Then                   '値を直接指定で再設定が必要な場合
                                         ' Size mode gives every object the same point size from
                                         ' TxtPoint, ignoring its old size.
@@ -145,7 +145,7 @@ Partial Public Class FrmCrResizer
                                     If rdoFontZoom.Checked Then                         '倍率フォント再設定が必要な場合
                                         sngFntSzNew = GetNewFont(RField.Font, hshFtSz, m_dblZoomW).Size
                                     ElseIf rdoFontDirect.Checked Then                   '直接指定で再設定が必要な場合
-                                        sngFntSzNew = RField.Font.Size * Convert.ToSingle((CType(numFontZoom.Value, Decimal) / 100))
+                                        sngFntSzNew = RField.Font.Size * Convert.ToSingle(numFontZoom.Value / 100)
                                     ElseIf rdoFontSize.Checked Then                   '値を直接指定で再設定が必要な場合
                                         sngFntSzNew = TxtPoint.Text
                                     End If
@@ -172,7 +172,7 @@ Partial Public Class FrmCrResizer
                                     If rdoFontZoom.Checked Then                         '倍率フォント再設定が必要な場合
                                         sngFntSzNew = GetNewFont(RField.Font, hshFtSz, m_dblZoomW).Size
                                     ElseIf rdoFontDirect.Checked Then                   '直接指定で再設定が必要な場合
-                                        sngFntSzNew = RField.Font.Size * Convert.ToSingle((CType(numFontZoom.Value, Decimal) / 100))
+                                        sngFntSzNew = RField.Font.Size * Convert.ToSingle(numFontZoom.Value / 100)
                                     ElseIf rdoFontSize.Checked Then                   '値を直接指定で再設定が必要な場合
                                         sngFntSzNew = TxtPoint.Text
                                     End If
@@ -252,9 +252,9 @@ Partial Public Class FrmCrResizer
 
                 ' The height is scaled by the height ratio and stored as Integer with VB rounding.
                 ' For example, 1500 × 0.9 gives 1350, and 1001 × 0.5 = 500.5 rounds to 500.
-                Dim lngTemp As Integer = Sec.Height * m_dblZoomH
+                Dim intHeight As Integer = Sec.Height * m_dblZoomH
                 Try
-                    Sec.Height = lngTemp
+                    Sec.Height = intHeight
                 Catch ex As Exception
                     ' If the engine rejects the scaled height, the section takes ContainerHeight
                     ' instead, so it still reaches the lowest object measured above.
@@ -378,7 +378,7 @@ Partial Public Class FrmCrResizer
     Private Sub GrdAddFiles(strFiles() As String)
         Dim cr As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
-            Dim tmpFile, strSize, strPaperSize, strTitle As String
+            Dim tmpFile, strSize, strPaperSize, strPrintDirection As String
             Dim intIndex, intLoop, intSubs As Integer
             Dim flgRptExists As Boolean
 
@@ -395,7 +395,7 @@ Partial Public Class FrmCrResizer
                     For intLoop = 0 To Grd.Items.Count - 1
                         ' Paths are compared case-insensitively against column 1. A file already
                         ' listed is selected again, not reloaded.
-                        If Grd.Items.Item(intLoop).SubItems(1).Text.ToLower = tmpFile.ToLower Then
+                        If Grd.Items.Item(intLoop).SubItems(m_ColIdx.Nm).Text.ToLower = tmpFile.ToLower Then
                             intIndex = intLoop
                             Exit For
                         End If
@@ -418,22 +418,22 @@ Partial Public Class FrmCrResizer
                         ' For example, PaperA4 gives A4.
                         strPaperSize = strPaperSize.Split("."c).Last.ToUpper.Replace("PAPER", "")
 
-                        strTitle = String.Empty
+                        strPrintDirection = String.Empty
                         If cr.PrintOptions.PaperOrientation = PaperOrientation.DefaultPaperOrientation Then
                             If m_defPrt.PrinterSettings.DefaultPageSettings.Landscape Then
-                                strTitle = "横(既定)"
+                                strPrintDirection = "横(既定)"
                             Else
-                                strTitle = "縦(既定)"
+                                strPrintDirection = "縦(既定)"
                             End If
                         Else
                             ' Any set orientation other than Landscape is shown as portrait.
                             If cr.PrintOptions.PaperOrientation = PaperOrientation.Landscape Then
-                                strTitle = "横"
+                                strPrintDirection = "横"
                             Else
-                                strTitle = "縦"
+                                strPrintDirection = "縦"
                             End If
                         End If
-                        strSize = strPaperSize & "/" & strTitle
+                        strSize = strPaperSize & "/" & strPrintDirection
 
                         intSubs = cr.Subreports.Count
                         cr.Close()
@@ -486,7 +486,7 @@ Partial Public Class FrmCrResizer
         Dim intLoop As Integer
         For intLoop = intRowSt To Grd.Items.Count - 1
             ' Row numbers are 1-based. Pass the first changed row to renumber only from there.
-            Grd.Items.Item(intLoop).SubItems(0).Text = intLoop + 1
+            Grd.Items.Item(intLoop).SubItems(m_ColIdx.Row).Text = intLoop + 1
         Next
     End Sub
     ''' <summary>

@@ -61,7 +61,7 @@ Partial Public Class FrmCrResizer
 
     Private Function MsgBoxReturn(ByVal strText As String) As DialogResult
         If Me.InvokeRequired Then
-            Return CType(CInt(CStr(Me.Invoke(New Func(Of Object, DialogResult)(AddressOf MsgBoxReturn2), New Object() {New Object() {strText}}))), DialogResult)
+            Return CType(Me.Invoke(New Func(Of Object, DialogResult)(AddressOf MsgBoxReturn2), New Object() {New Object() {strText}}), DialogResult)
         End If
         ' MsgBoxResult.Yes and No have the same values as DialogResult.Yes and No (6 and 7), so
         ' the cast keeps the answer.
