@@ -5,7 +5,7 @@ namespace CRAXDDRT
     using System;
     using System.Runtime.InteropServices;
 
-    [ComImport, Guid("2B78E408-E7D0-49BF-8F16-CFD6324DB307"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(0x190)]
+    [ComImport, Guid("2B78E408-E7D0-49BF-8F16-CFD6324DB307"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation)]
     public interface IDRunningTotalFieldDefinition
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -16,7 +16,7 @@ namespace CRAXDDRT
         void deleteRunningTotalField();
     }
 
-    [ComImport, Guid("2B78E40E-E7D0-49BF-8F16-CFD6324DB307"), TypeLibType(0x190), InterfaceType(ComInterfaceType.InterfaceIsDual)]
+    [ComImport, Guid("2B78E40E-E7D0-49BF-8F16-CFD6324DB307"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation), InterfaceType(ComInterfaceType.InterfaceIsDual)]
     public interface IDSQLExpressionFieldDefinition
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -27,7 +27,7 @@ namespace CRAXDDRT
         void deleteSQLExpressionField();
     }
 
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), Guid("2B78E40A-E7D0-49BF-8F16-CFD6324DB307"), TypeLibType(0x190)]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), Guid("2B78E40A-E7D0-49BF-8F16-CFD6324DB307"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation)]
     public interface IDSubreportObject
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -40,7 +40,7 @@ namespace CRAXDDRT
         void closeSubreport();
     }
 
-    [ComImport, TypeLibType(0x190), Guid("2B78E405-E7D0-49BF-8F16-CFD6324DB307"), InterfaceType(ComInterfaceType.InterfaceIsDual)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation), Guid("2B78E405-E7D0-49BF-8F16-CFD6324DB307"), InterfaceType(ComInterfaceType.InterfaceIsDual)]
     public interface IDTextObject
     {
         [MethodImpl(MethodImplOptions.InternalCall)]

@@ -1,6 +1,6 @@
 namespace CRAXDDRT
 {
-  [global::System.Runtime.InteropServices.ComImport, global::System.Runtime.InteropServices.Guid("169F7037-1DE6-4DDD-8DBC-61AD460FE68C"), global::System.Runtime.InteropServices.ClassInterface((short) 0)]
+  [global::System.Runtime.InteropServices.ComImport, global::System.Runtime.InteropServices.Guid("169F7037-1DE6-4DDD-8DBC-61AD460FE68C"), global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
   public class DatabaseTablesClass : IDatabaseTables, CRAXDDRT.DatabaseTables, System.Collections.IEnumerable
   {
     [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall), global::System.Runtime.InteropServices.DispId(-4)]

@@ -1,6 +1,6 @@
 namespace CRAXDDRT
 {
-  [global::System.Runtime.InteropServices.Guid("A89D6C7A-278D-45C7-865B-23F8D43F9B74"), global::System.Runtime.InteropServices.ComImport, global::System.Runtime.InteropServices.ClassInterface((short) 0)]
+  [global::System.Runtime.InteropServices.Guid("A89D6C7A-278D-45C7-865B-23F8D43F9B74"), global::System.Runtime.InteropServices.ComImport, global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
   public class FieldDefinitionsClass : IFieldDefinitions, CRAXDDRT.FieldDefinitions, System.Collections.IEnumerable
   {
     [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall), global::System.Runtime.InteropServices.DispId(-4)]

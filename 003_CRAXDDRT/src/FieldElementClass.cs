@@ -1,6 +1,6 @@
 namespace CRAXDDRT
 {
-  [global::System.Runtime.InteropServices.ClassInterface((short) 0), global::System.Runtime.InteropServices.Guid("5ADDD4E6-2E48-4C3B-997A-413621D9A5CF"), global::System.Runtime.InteropServices.ComImport]
+  [global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None), global::System.Runtime.InteropServices.Guid("5ADDD4E6-2E48-4C3B-997A-413621D9A5CF"), global::System.Runtime.InteropServices.ComImport]
   public class FieldElementClass : IFieldElement, CRAXDDRT.FieldElement
   {
     [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall), global::System.Runtime.InteropServices.DispId(503)]

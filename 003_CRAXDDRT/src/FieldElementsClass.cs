@@ -1,6 +1,6 @@
 namespace CRAXDDRT
 {
-  [global::System.Runtime.InteropServices.ComImport, global::System.Runtime.InteropServices.Guid("464B711F-38BC-40B6-B2E2-F8BF5FF44119"), global::System.Runtime.InteropServices.ClassInterface((short) 0)]
+  [global::System.Runtime.InteropServices.ComImport, global::System.Runtime.InteropServices.Guid("464B711F-38BC-40B6-B2E2-F8BF5FF44119"), global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
   public class FieldElementsClass : IFieldElements, CRAXDDRT.FieldElements, System.Collections.IEnumerable
   {
     [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall), global::System.Runtime.InteropServices.DispId(-4)]

@@ -1,6 +1,6 @@
 namespace CRAXDDRT
 {
-  [global::System.Runtime.InteropServices.ClassInterface((short) 0), global::System.Runtime.InteropServices.Guid("33DA1CC6-267E-4128-A782-A1F23F53E696"), global::System.Runtime.InteropServices.ComImport]
+  [global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None), global::System.Runtime.InteropServices.Guid("33DA1CC6-267E-4128-A782-A1F23F53E696"), global::System.Runtime.InteropServices.ComImport]
   public class FieldObjectClass : IFieldObject, CRAXDDRT.FieldObject, CRAXDDRT.IDFieldObject, CRAXDDRT.IReportObject, CRAXDDRT.IDReportObject
   {
     extern string CRAXDDRT.IReportObject.Name {

@@ -5,7 +5,7 @@ namespace CRAXDDRT
     using System;
     using System.Runtime.InteropServices;
 
-    [ComImport, Guid("2B78E403-E7D0-49BF-8F16-CFD6324DB307"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(0x190)]
+    [ComImport, Guid("2B78E403-E7D0-49BF-8F16-CFD6324DB307"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation)]
     public interface IDReportObject
     {
         [MethodImpl(MethodImplOptions.InternalCall)]

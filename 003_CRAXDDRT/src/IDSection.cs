@@ -5,7 +5,7 @@ namespace CRAXDDRT
     using System;
     using System.Runtime.InteropServices;
 
-    [ComImport, Guid("2B78E402-E7D0-49BF-8F16-CFD6324DB307"), TypeLibType(0x190), InterfaceType(ComInterfaceType.InterfaceIsDual)]
+    [ComImport, Guid("2B78E402-E7D0-49BF-8F16-CFD6324DB307"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation), InterfaceType(ComInterfaceType.InterfaceIsDual)]
     public interface IDSection
     {
         [MethodImpl(MethodImplOptions.InternalCall)]

@@ -4,7 +4,7 @@ namespace CRAXDDRT
     using System;
     using System.Runtime.InteropServices;
 
-    [Guid("2B78E40F-E7D0-49BF-8F16-CFD6324DB307"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(0x190)]
+    [Guid("2B78E40F-E7D0-49BF-8F16-CFD6324DB307"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation)]
     public interface IDTextObject2
     {
         [MethodImpl(MethodImplOptions.InternalCall)]

@@ -3,7 +3,7 @@ using System.Runtime.InteropServices;
 
 namespace CRAXDDRT {
 	[Guid("AF376818-6120-4E28-96DD-63FD2DC27B7A")]
-	[TypeLibType(4304)]
+	[TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface IDatabase {
 		[DispId(228)]
@@ -28,11 +28,11 @@ namespace CRAXDDRT {
 		void LogOnServerEx([In][MarshalAs(UnmanagedType.BStr)] string pDllName, [In][MarshalAs(UnmanagedType.BStr)] string pServerName, [Optional][In][MarshalAs(UnmanagedType.Struct)] object pDatabaseName, [Optional][In][MarshalAs(UnmanagedType.Struct)] object pUserID, [Optional][In][MarshalAs(UnmanagedType.Struct)] object pPassword, [Optional][In][MarshalAs(UnmanagedType.Struct)] object pServerType, [Optional][In][MarshalAs(UnmanagedType.Struct)] object pConnectionString);
 
 		[DispId(725)]
-		[TypeLibFunc(64)]
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 		void LogOnServerWithPrivateInfo([In][MarshalAs(UnmanagedType.BStr)] string pDllName, [In][MarshalAs(UnmanagedType.Struct)] object privateInfo);
 
 		[DispId(721)]
-		[TypeLibFunc(64)]
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 		void ConvertDatabaseDriver([In][MarshalAs(UnmanagedType.BStr)] string pDllName, [In] bool blDoImmediateConvert);
 	}
 }

@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 
 namespace CRAXDDRT {
 	[Guid("AF37681D-6120-4E28-96DD-63FD2DC27B7A")]
-	[TypeLibType(4304)]
+	[TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface IDatabaseFieldDefinitions : IEnumerable {
 		[DispId(-4)]

@@ -3,11 +3,11 @@ using System.Runtime.InteropServices;
 
 namespace CRAXDDRT {
 	[Guid("AF37681A-6120-4E28-96DD-63FD2DC27B7A")]
-	[TypeLibType(4304)]
+	[TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface IDatabaseTable {
 		[DispId(233)]
-		[TypeLibFunc(64)]
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 		void SetPrivateData([In] int dataTag, [In][MarshalAs(UnmanagedType.Struct)] object data);
 
 		[DispId(234)]
@@ -17,11 +17,11 @@ namespace CRAXDDRT {
 		bool TestConnectivity();
 
 		[DispId(319)]
-		[TypeLibFunc(64)]
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 		void SetLogOnInfo([In][MarshalAs(UnmanagedType.BStr)] string pServerName, [Optional][In][MarshalAs(UnmanagedType.Struct)] object pDatabaseName, [Optional][In][MarshalAs(UnmanagedType.Struct)] object pUserID, [Optional][In][MarshalAs(UnmanagedType.Struct)] object pPassword);
 
 		[DispId(320)]
-		[TypeLibFunc(64)]
+		[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 		void SetSessionInfo([In][MarshalAs(UnmanagedType.BStr)] string pSessionUserID, [In][MarshalAs(UnmanagedType.BStr)] string pSessionPassword);
 
 		[DispId(651)]

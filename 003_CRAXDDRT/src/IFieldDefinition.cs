@@ -3,7 +3,7 @@ using System.Runtime.InteropServices;
 
 namespace CRAXDDRT {
 	[Guid("AF37680D-6120-4E28-96DD-63FD2DC27B7A")]
-	[TypeLibType(4304)]
+	[TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface IFieldDefinition {
 		[DispId(101)]

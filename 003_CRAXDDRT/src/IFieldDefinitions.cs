@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 
 namespace CRAXDDRT {
 	[Guid("AF376851-6120-4E28-96DD-63FD2DC27B7A")]
-	[TypeLibType(4288)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	[ComImport]
 	public interface IFieldDefinitions : IEnumerable {
 		[DispId(-4)]

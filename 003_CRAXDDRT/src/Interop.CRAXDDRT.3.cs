@@ -7,8 +7,8 @@ namespace CRAXDDRT
 {
     [ComImport]
     [Guid("2B78E401-E7D0-49BF-8F16-CFD6324DB307")]
-    [TypeLibType(400)]
-    [InterfaceType(1)]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIUnknown)]
     public interface IDArea
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -17,8 +17,8 @@ namespace CRAXDDRT
 
     [ComImport]
     [Guid("2B78E40B-E7D0-49BF-8F16-CFD6324DB307")]
-    [TypeLibType(400)]
-    [InterfaceType(1)]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIUnknown)]
     public interface IDCrossTabObject
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -29,9 +29,9 @@ namespace CRAXDDRT
     }
 
     [ComImport]
-    [InterfaceType(1)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIUnknown)]
     [Guid("2B78E407-E7D0-49BF-8F16-CFD6324DB307")]
-    [TypeLibType(400)]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation)]
     public interface IDDatabaseFieldDefinition
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -39,9 +39,9 @@ namespace CRAXDDRT
     }
 
     [ComImport]
-    [TypeLibType(400)]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FOleAutomation)]
     [Guid("B5D7967C-F798-453B-AE0B-9909F8C80F66")]
-    [InterfaceType(1)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIUnknown)]
     public interface IDDatabaseTable
     {
         [MethodImpl(MethodImplOptions.InternalCall)]

@@ -33,7 +33,7 @@ namespace CRAXDDRT {
         public virtual extern PageGenerator DrillOnGraph([In()] int PageNumber, [In()] int xOffset, [In()] int yOffset);
         
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(253)]
         public virtual extern void SearchForText([In()] [MarshalAs(UnmanagedType.BStr)] string Text, [In()] CRSearchDirection direction, out int pPageNumber);
         
@@ -90,12 +90,12 @@ namespace CRAXDDRT {
         
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(303)]
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         public virtual extern void SetCurrentValue([In()] [MarshalAs(UnmanagedType.Struct)] object CurrentValue, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object ValueType);
         
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(304)]
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         public virtual extern void SetDefaultValue([In()] [MarshalAs(UnmanagedType.Struct)] object DefaultValue, [In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object ValueType);
         
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -220,7 +220,7 @@ namespace CRAXDDRT {
     
     [ClassInterface(ClassInterfaceType.None)]
     [Guid("C2E9B951-60F5-4230-B9BA-692B7C0E8D85")]
-    [TypeLibType(2)]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [ComImport()]
     public class ParameterValueInfosClass : IParameterValueInfos, ParameterValueInfos, System.Collections.IEnumerable {
         
@@ -239,7 +239,7 @@ namespace CRAXDDRT {
     }
     
     [ComImport()]
-    [TypeLibType(2)]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [Guid("780F0537-CC28-42DB-85A8-576A28248A38")]
     [ClassInterface(ClassInterfaceType.None)]
     public class ParameterValuesClass : IParameterValues, ParameterValues, System.Collections.IEnumerable {
