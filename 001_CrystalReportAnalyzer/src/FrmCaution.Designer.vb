@@ -24,7 +24,7 @@ Partial Class FrmCaution
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmCaution))
         Me.txt = New System.Windows.Forms.TextBox()
-        Me.btnOutChange = New System.Windows.Forms.Button()
+        Me.btnClose = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'txt
@@ -42,22 +42,22 @@ Partial Class FrmCaution
         Me.txt.TabStop = False
         Me.txt.Text = resources.GetString("txt.Text")
         '
-        'btnOutChange
+        'btnClose
         '
-        Me.btnOutChange.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.btnClose.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnOutChange.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.btnOutChange.Location = New System.Drawing.Point(40, 222)
-        Me.btnOutChange.Name = "btnOutChange"
-        Me.btnOutChange.Size = New System.Drawing.Size(302, 32)
-        Me.btnOutChange.TabIndex = 0
-        Me.btnOutChange.Text = "閉じる"
+        Me.btnClose.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnClose.Location = New System.Drawing.Point(40, 222)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(302, 32)
+        Me.btnClose.TabIndex = 0
+        Me.btnClose.Text = "閉じる"
         '
         'FrmCaution
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(402, 264)
-        Me.Controls.Add(Me.btnOutChange)
+        Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.txt)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "FrmCaution"
@@ -68,5 +68,5 @@ Partial Class FrmCaution
 
     End Sub
     Friend WithEvents txt As System.Windows.Forms.TextBox
-    Private WithEvents btnOutChange As System.Windows.Forms.Button
+    Private WithEvents btnClose As System.Windows.Forms.Button
 End Class

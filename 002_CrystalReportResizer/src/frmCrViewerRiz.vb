@@ -82,7 +82,7 @@ Public Class FrmCrViewerRiz
         Cursor.Current = Cursors.WaitCursor
         ' If loading a report switches visual styles off, they are turned back on below when they
         ' were on before.
-        Dim rendervisualsaves As Boolean = Application.RenderWithVisualStyles
+        Dim useWindowsStyle As Boolean = Application.RenderWithVisualStyles
         ' A document already in the viewer is closed and disposed first, including one passed in
         ' as RptDocSample, so the viewer owns whatever it shows.
         If (Not crv.ReportSource Is Nothing) Then
@@ -127,8 +127,8 @@ Public Class FrmCrViewerRiz
             End If
         End If
 
-        If Application.RenderWithVisualStyles <> rendervisualsaves Then
-            If rendervisualsaves Then
+        If Application.RenderWithVisualStyles <> useWindowsStyle Then
+            If useWindowsStyle Then
                 Application.VisualStyleState = VisualStyles.VisualStyleState.ClientAndNonClientAreasEnabled
             End If
         End If
