@@ -4,9 +4,6 @@ Imports System.Threading
 Partial Public Class FrmCrAnalyzer
     Inherits System.Windows.Forms.Form
 
-#Region "コントロール"
-#End Region
-
 #Region "ロードイベント"
 
     ''' <summary>

@@ -3,16 +3,6 @@ Imports System.Text
 Partial Public Class FrmCrAnalyzer
     Inherits System.Windows.Forms.Form
 
-    '停止フラグ
-
-    '開くウィンドウ
-
-    'クロック用
-
-    '解析結果の集計値
-
-    '式列挙変数
-
 #Region "解析とレポート作成"
 
     '--------------------------------------------------------------------------------
@@ -296,14 +286,14 @@ Partial Public Class FrmCrAnalyzer
             Dim idxPos As Integer
 
             'カウント対象をコード部にする
-            For m_CurIdx As Integer = 0 To strCode.Length - 1 Step 1
-                If m_CurIdx > 0 Then
+            For intIdx As Integer = 0 To strCode.Length - 1 Step 1
+                If intIdx > 0 Then
                     str_code += Chr(34)
                 End If
-                If (m_CurIdx + 1) Mod 2 <> 0 Then
-                    idxPos = strCode(m_CurIdx).IndexOf("'")
+                If (intIdx + 1) Mod 2 <> 0 Then
+                    idxPos = strCode(intIdx).IndexOf("'")
                     If idxPos <> -1 Then
-                        str_code += strCode(m_CurIdx).Remove(idxPos)
+                        str_code += strCode(intIdx).Remove(idxPos)
                         ' The comment is everything after the code part, cut from strLine by
                         ' length. This only works because every replacement above keeps the line
                         ' length unchanged.
@@ -314,9 +304,9 @@ Partial Public Class FrmCrAnalyzer
                     ' Spaces inside a literal become X so the literal counts as one word and its
                     ' contents are never matched as keywords. The length stays the same, which
                     ' keeps the offset used for str_comment correct.
-                    strCode(m_CurIdx) = strCode(m_CurIdx).Replace(Space(1), "X")
+                    strCode(intIdx) = strCode(intIdx).Replace(Space(1), "X")
                 End If
-                str_code += strCode(m_CurIdx)
+                str_code += strCode(intIdx)
             Next
 
             m_dcmColCnt(m_ColIdx.FrmChrs) += strLine.Length

@@ -7,12 +7,6 @@ Imports System.Text
 Partial Public Class FrmCrResizer
     Inherits System.Windows.Forms.Form
 
-#Region "インスタンス変数名の定義"
-#End Region
-
-#Region "コンポーネントデザイナーで配置を調整する必要があるコントロール"
-#End Region
-
 #Region "内部処理"
     ''' <summary>
     ''' オブジェクトのリサイズ

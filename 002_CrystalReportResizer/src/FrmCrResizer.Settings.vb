@@ -5,8 +5,6 @@ Imports System.Net
 Partial Public Class FrmCrResizer
     Inherits System.Windows.Forms.Form
 
-    '設定ファイル項目
-
 #Region "コントロールイベント"
 
     ''' <summary>
