@@ -456,7 +456,7 @@ Partial Public Class FrmCrAnalyzer
 				Dim SheetApp As New DSOFile.OleDocumentProperties() ' Document summary information object
 				SheetApp.Open(strCrystalFilePath, True, DSOFile.dsoFileOpenOptions.dsoOptionOpenReadOnlyIfNoWriteAccess)
 				Try
-					GrdSetText(intRow, m_ColIdx.EdtCnt, CStr(SheetApp.SummaryProperties.RevisionNumber))
+					GrdSetText(intRow, m_ColIdx.EdtCnt, SheetApp.SummaryProperties.RevisionNumber)
 					GrdSetText(intRow, m_ColIdx.TtlTm, CStr(SheetApp.SummaryProperties.TotalEditTime))
 				Finally
 					SheetApp.Close(False) ' Close document
