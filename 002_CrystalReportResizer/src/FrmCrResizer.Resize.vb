@@ -216,12 +216,11 @@ Partial Public Class FrmCrResizer
                             ' m_blnCancel and stops walking this document, leaving later sections
                             ' unscaled.
                             Case Else
-                                If MsgBox("現在のツールのバージョンではレポートオブジェクト'" & RObj.Kind.ToString & "'には対応していません。" & vbCrLf & _
+                                If MsgBoxReturn("現在のツールのバージョンではレポートオブジェクト'" & RObj.Kind.ToString & "'には対応していません。" & vbCrLf & _
                                           "ドキュメント:" & Doc.Name & vbCrLf & _
                                           "セクション:" & Sec.Name & vbCrLf & _
                                           "オブジェクト:" & RObj.Name & vbCrLf & _
-                                          "このまま処理を続行しますか？" & vbCrLf _
-                                          , MsgBoxStyle.YesNo, "確認") = MsgBoxResult.No Then
+                                          "このまま処理を続行しますか？" & vbCrLf) = DialogResult.No Then
                                     m_blnCancel = True
                                     Exit Sub
                                 End If
@@ -232,12 +231,11 @@ Partial Public Class FrmCrResizer
                         ' A failure on one object asks the user. Yes continues with the next
                         ' object, and the failing object may be left partly scaled.
                         m_strErrMsgRow = ex.Message
-                        If MsgBox(m_strErrMsgRow & vbCrLf & _
+                        If MsgBoxReturn(m_strErrMsgRow & vbCrLf & _
                           "ドキュメント:" & Doc.Name & vbCrLf & _
                           "セクション:" & Sec.Name & vbCrLf & _
                           "オブジェクト:" & RObj.Name & vbCrLf & _
-                          "このまま処理を続行しますか？" & vbCrLf _
-                          , MsgBoxStyle.YesNo, "確認") = MsgBoxResult.No Then
+                          "このまま処理を続行しますか？" & vbCrLf) = DialogResult.No Then
                             m_blnCancel = True
                             Exit Sub
                         End If
@@ -259,11 +257,10 @@ Partial Public Class FrmCrResizer
                 ' Failures outside the object loop, such as the checklist lookup, are reported per
                 ' section. Yes moves on to the next section.
                 m_strErrMsgRow = ex.Message
-                If MsgBox(m_strErrMsgRow & vbCrLf & _
+                If MsgBoxReturn(m_strErrMsgRow & vbCrLf & _
                   "ドキュメント:" & Doc.Name & vbCrLf & _
                   "セクション:" & Sec.Name & vbCrLf & _
-                  "このまま処理を続行しますか？" & vbCrLf _
-                  , MsgBoxStyle.YesNo, "確認") = MsgBoxResult.No Then
+                  "このまま処理を続行しますか？" & vbCrLf) = DialogResult.No Then
                     m_blnCancel = True
                     Exit Sub
                 End If
